@@ -1,0 +1,168 @@
+Imports System.Data.SQLite
+
+Public Class frmFormDrill
+
+    Private Initialized As Boolean = False
+
+    Private VocabForm As frmSollaNo
+
+    ''' <summary>
+    ''' Starts True so option clicks are ignored until NewWord has filled in the choices.
+    ''' </summary>
+    Private IgnoreEvents As Boolean = True
+    Private RunningScore As Integer = 0
+    Private CorrectAnswer As String = ""
+
+    ''' <summary>
+    ''' The form must be shown with a frmSollaNo owner; the database, language box and random
+    ''' generator all come from it.
+    ''' </summary>
+    Private Sub frmFormDrill_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        VocabForm = CType(Me.Owner, frmSollaNo)
+        UpdateFonts()
+        NewWord()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+
+    Private Sub UpdateFonts()
+        ' Only the first Settings row is read.
+        Dim cmdFont As SQLiteCommand = New SQLiteCommand("SELECT * FROM Settings", CType(Me.Owner, frmSollaNo).VocabDatabase)
+        Dim rdrFont As SQLiteDataReader = cmdFont.ExecuteReader
+        ' Called again at the end of NewWord, so this also clears the previous selection, and the
+        ' font reset removes strikeouts from the last question.
+        rdOpt1.Checked = False
+        rdOpt2.Checked = False
+        rdOpt3.Checked = False
+        rdOpt4.Checked = False
+        rdOpt5.Checked = False
+        rdOpt6.Checked = False
+        rdOpt7.Checked = False
+        If rdrFont.Read Then
+            Dim BigFont As Font = New Font(rdrFont("FontName").ToString, Single.Parse(rdrFont("FontSize").ToString))
+            Dim SmallFont As Font
+            Try
+                SmallFont = New Font(rdrFont("FontNameAnswers").ToString, Single.Parse(rdrFont("FontSizeAnswers").ToString))
+            Catch
+                SmallFont = New Font(rdrFont("FontName").ToString, Single.Parse(rdrFont("FontSize").ToString))
+            End Try
+
+            lblQuestion.Font = BigFont
+            rdOpt1.Font = SmallFont
+            rdOpt2.Font = SmallFont
+            rdOpt3.Font = SmallFont
+            rdOpt4.Font = SmallFont
+            rdOpt5.Font = SmallFont
+            rdOpt6.Font = SmallFont
+            rdOpt7.Font = SmallFont
+        End If
+    End Sub
+
+    Private Sub rdOpts_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdOpt1.Click, rdOpt2.Click, rdOpt3.Click, rdOpt4.Click, rdOpt5.Click, rdOpt6.Click, rdOpt7.Click
+        ' Blocks re-entry while the answer is handled, since a correct answer calls NewWord from
+        ' inside this handler.
+        If IgnoreEvents Then Exit Sub
+        IgnoreEvents = True
+        ' Matches on text, so any choice showing the same text as the answer counts as correct.
+        If CType(sender, RadioButton).Text = CorrectAnswer Then
+            Me.NotifyAnswer(True, CType(sender, RadioButton))
+        Else
+            Me.NotifyAnswer(False, CType(sender, RadioButton))
+        End If
+        IgnoreEvents = False
+    End Sub
+
+    Private Sub NewWord()
+        IgnoreEvents = True
+        ' Lowest Right minus Wrong comes first, so the prompt is drawn from the 30 weakest
+        ' entries.
+        Dim cmdGetAWord As SQLiteCommand = New SQLiteCommand("SELECT * FROM Grammar WHERE Language = @Language ORDER BY (RIGHT-WRONG) LIMIT 30", VocabForm.VocabDatabase)
+        cmdGetAWord.Parameters.AddWithValue("@Language", VocabForm.cmbLang.Text)
+        ' COUNT(*) returns one row, so LIMIT does not cap it; Math.Min keeps the bound within 30,
+        ' e.g. 50 rows give 30 and 12 give 11.
+        Dim cmdGetCount As SQLiteCommand = New SQLiteCommand("SELECT COUNT(*) FROM Grammar WHERE Language = @Language ORDER BY (RIGHT-WRONG) LIMIT 30", VocabForm.VocabDatabase)
+        cmdGetCount.Parameters.AddWithValue("@Language", VocabForm.cmbLang.Text)
+        Dim rdrGetAWord As SQLiteDataReader = cmdGetAWord.ExecuteReader
+        Dim intWordCount As Integer = Integer.Parse(cmdGetCount.ExecuteScalar.ToString)
+        Dim intWord As Integer = VocabForm.RandomGenerator.GetNext(0, Math.Min(30, intWordCount - 1))
+        For i As Integer = 0 To intWord - 1
+            rdrGetAWord.Read()
+        Next
+        Dim Options As ArrayList = New ArrayList
+        CorrectAnswer = rdrGetAWord("L2").ToString
+        Options.Add(CorrectAnswer)
+        lblQuestion.Text = rdrGetAWord("L1").ToString
+        Try
+            ' Shows 0 when Right or Wrong is empty or not numeric.
+            lblWordScore.Text = (Integer.Parse(rdrGetAWord("Right").ToString) - Integer.Parse(rdrGetAWord("Wrong").ToString)).ToString
+        Catch
+            lblWordScore.Text = "0"
+        End Try
+        rdrGetAWord.Close()
+        Do While Options.Count < 7
+            Dim cmdGetAnOption As SQLiteCommand = New SQLiteCommand("SELECT * FROM Grammar WHERE Language = @Language", VocabForm.VocabDatabase)
+            cmdGetAnOption.Parameters.AddWithValue("@Language", VocabForm.cmbLang.Text)
+            Dim cmdGetOptionCount As SQLiteCommand = New SQLiteCommand("SELECT COUNT(*) FROM Grammar WHERE Language = @Language", VocabForm.VocabDatabase)
+            cmdGetOptionCount.Parameters.AddWithValue("@Language", VocabForm.cmbLang.Text)
+            Dim rdrGetAnOption As SQLiteDataReader = cmdGetAnOption.ExecuteReader
+            Dim intOptionCount As Integer = Integer.Parse(cmdGetOptionCount.ExecuteScalar.ToString)
+            Dim intOption As Integer = VocabForm.RandomGenerator.GetNext(0, intWordCount - 1)
+            For i As Integer = 0 To intOption - 1
+                rdrGetAnOption.Read()
+            Next
+            Options.Add(rdrGetAnOption("L2"))
+        Loop
+
+        Dim rdOptions As ArrayList = New ArrayList
+        rdOptions.Add(rdOpt1)
+        rdOptions.Add(rdOpt2)
+        rdOptions.Add(rdOpt3)
+        rdOptions.Add(rdOpt4)
+        rdOptions.Add(rdOpt5)
+        rdOptions.Add(rdOpt6)
+        rdOptions.Add(rdOpt7)
+
+        ' Options(0) is the correct answer, so it lands on a random button; each button gets
+        ' exactly one text.
+        Do While rdOptions.Count > 0
+            Dim rdTmp As Integer = CType(Me.Owner, frmSollaNo).RandomGenerator.GetNext(0, rdOptions.Count - 1)
+            CType(rdOptions.Item(rdTmp), RadioButton).Text = Options.Item(0).ToString
+            Options.RemoveAt(0)
+            rdOptions.RemoveAt(rdTmp)
+        Loop
+
+        UpdateFonts()
+
+        IgnoreEvents = False
+    End Sub
+
+    Private Sub NotifyAnswer(ByVal Correct As Boolean, ByRef rd As RadioButton)
+        If Correct Then
+            Dim ogCol As Color = lblQuestion.BackColor
+            lblQuestion.BackColor = Color.LightGreen
+            lblQuestion.Text = frmSollaNo.GeneralStrings.GetString("Correct")
+            RunningScore += 1
+            ' Sleep blocks the UI thread, so the green label must be painted first.
+            Me.Refresh()
+            System.Threading.Thread.Sleep(600)
+            lblQuestion.BackColor = ogCol
+            lblSessionScore.Text = RunningScore.ToString
+            ' Matches on L2 only, so every row with that text is updated, whatever its language.
+            Dim cmdUpdateScore As SQLiteCommand = New SQLiteCommand("UPDATE Grammar SET Right = Right + 1 WHERE L2 = @L2", VocabForm.VocabDatabase)
+            cmdUpdateScore.Parameters.AddWithValue("@L2", CorrectAnswer)
+            cmdUpdateScore.ExecuteNonQuery()
+            NewWord()
+        Else
+            ' A wrong answer keeps the same question and costs a point each time.
+            rd.Font = New Font(rd.Font, FontStyle.Strikeout)
+            RunningScore -= 1
+            lblSessionScore.Text = RunningScore.ToString
+            Dim cmdUpdateScore As SQLiteCommand = New SQLiteCommand("UPDATE Grammar SET Wrong = Wrong + 1 WHERE L2 = @L2", VocabForm.VocabDatabase)
+            cmdUpdateScore.Parameters.AddWithValue("@L2", CorrectAnswer)
+            cmdUpdateScore.ExecuteNonQuery()
+        End If
+    End Sub
+
+End Class
