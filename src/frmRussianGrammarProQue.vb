@@ -107,7 +107,7 @@ Partial Friend Class frmRussianGrammarProQue
 		' present.
 		ClearAll
 		
-        gramRS = SQLiteDAOReplacement.Open("SELECT * from RussianGrammarProQue WHERE sNominative = '" & inputName & "'", CType(Me.Owner, frmSollaNo).GrammarDatabase)
+        gramRS = SQLiteDAOReplacement.Open(CType(Me.Owner, frmSollaNo).GrammarDatabase, "SELECT * from RussianGrammarProQue WHERE sNominative = '" & inputName & "'")
 		' Keys are the text box name suffixes, which txtFields_TextChanged reads back.
 		TagValues.Add("3", gramRS("snominative").Value.ToString)
 		TagValues.Add("4", gramRS("sgenitive").Value.ToString)

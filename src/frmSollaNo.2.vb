@@ -60,6 +60,9 @@ Partial Public Class frmSollaNo
             End If
         Catch
         End Try
+        ' Bounds are saved only from here on, so the placement while the window first shows does
+        ' not overwrite the stored ones before they are read.
+        Initialized = True
 
         'Set up settings form
         Try
@@ -102,24 +105,28 @@ Partial Public Class frmSollaNo
         ' A position is saved only while visible, not minimized, with non-negative coordinates and
         ' a size above 1. A window placed left of or above the screen origin keeps its last
         ' non-negative position.
-        If Me.Visible And (Me.WindowState <> FormWindowState.Minimized) And Me.Location.X > -1 And Me.Location.Y > -1 And Me.Size.Width > 1 And Me.Size.Height > 1 Then
+        If Initialized And Me.Visible And (Me.WindowState <> FormWindowState.Minimized) And Me.Location.X > -1 And Me.Location.Y > -1 And Me.Size.Width > 1 And Me.Size.Height > 1 Then
             key.SetValue(Me.Name & "_x", Me.Location.X)
             key.SetValue(Me.Name & "_y", Me.Location.Y)
             key.SetValue(Me.Name & "_w", Me.Size.Width)
             key.SetValue(Me.Name & "_h", Me.Size.Height)
         End If
+        ' Closing the key writes it out at once (Mono keeps registry writes until then).
+        key.Close()
     End Sub
 
     Private Sub form_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\\SollaNo")
         ' This repeats the Move logic, because a resize alone (for example dragging the right
         ' edge) raises no Move event.
-        If Me.Visible And (Me.WindowState <> FormWindowState.Minimized) And Me.Location.X > -1 And Me.Location.Y > -1 And Me.Size.Width > 1 And Me.Size.Height > 1 Then
+        If Initialized And Me.Visible And (Me.WindowState <> FormWindowState.Minimized) And Me.Location.X > -1 And Me.Location.Y > -1 And Me.Size.Width > 1 And Me.Size.Height > 1 Then
             key.SetValue(Me.Name & "_x", Me.Location.X)
             key.SetValue(Me.Name & "_y", Me.Location.Y)
             key.SetValue(Me.Name & "_w", Me.Size.Width)
             key.SetValue(Me.Name & "_h", Me.Size.Height)
         End If
+        ' Closing the key writes it out at once (Mono keeps registry writes until then).
+        key.Close()
     End Sub
 
     Private Sub dgvStacks_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvStacks.DoubleClick

@@ -1,0 +1,7 @@
+''' <summary>
+''' Placeholder until its issue lands: a plain form with the members its callers use.
+''' </summary>
+Public Class frmLatinIrregularVerbsSubj
+    Inherits Form
+
+End Class
