@@ -133,4 +133,66 @@ Partial Friend Class frmLatinVerbsIndic
 	''' </summary>
 	Dim ClearingAll As Boolean = False
 
+	Private Sub frmLatinVerbsIndic_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+		' The 72 answer boxes are the form's TextBoxes; each is named after its column.
+		For Each c As Control In Controls
+			If TypeOf c Is TextBox Then
+				AddHandler c.TextChanged, AddressOf Fields_Changed
+				AddHandler c.Enter, AddressOf Fields_Changed
+			End If
+		Next
+		' The enum names First..Fourth are also the resource keys.
+		Me.Text = Me.Text & " (" & frmSollaNo.GeneralStrings.GetString(VerbType.ToString) & ")"
+		FillVerbList()
+	End Sub
+
+	''' <summary>
+	''' Every verb of the conjugation the form was opened for, e.g. from LatinConjugationIndic1ST.
+	''' </summary>
+	Private Function OpenVerbs() As SQLiteDAOReplacement
+		Return frmLatinVerbDrill.OpenTable(Me, "LatinConjugationIndic" & frmLatinVerbDrill.Suffix(VerbType))
+	End Function
+
+	Private Sub FillVerbList()
+		lstVerbs.Items.Clear()
+		rs = OpenVerbs()
+		Do While Not rs.EOF
+			lstVerbs.Items.Add(rs("Infinitive").Value.ToString & " (" & rs("English").Value.ToString & ")")
+			rs.MoveNext()
+		Loop
+		rs.Close()
+		If lstVerbs.Items.Count > 0 Then lstVerbs.SelectedIndex = 0
+	End Sub
+
+	Private Sub lstVerbs_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lstVerbs.SelectedIndexChanged
+		If lstVerbs.SelectedIndex = -1 Then Exit Sub
+		ClearAll()
+		' The list holds the rows in the same order, so the selected verb's row is found by counting.
+		rs = OpenVerbs()
+		For i As Integer = 1 To lstVerbs.SelectedIndex
+			rs.MoveNext()
+		Next
+		Answers = frmLatinVerbDrill.ReadAnswers(rs)
+	End Sub
+
+	Private Sub Fields_Changed(ByVal sender As Object, ByVal e As EventArgs)
+		If ClearingAll Or rs Is Nothing OrElse rs.EOF Then Exit Sub
+		frmLatinVerbDrill.CheckAnswer(CType(sender, TextBox), Answers)
+	End Sub
+
+	Private Sub ClearAll()
+		ClearingAll = True
+		frmLatinVerbDrill.ClearBoxes(Controls)
+		ClearingAll = False
+	End Sub
+
+	Private Sub btnShowAnswers_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnShowAnswers.Click
+		If rs Is Nothing OrElse rs.EOF Then Exit Sub
+		frmLatinVerbDrill.ShowAnswers(Controls, Answers)
+	End Sub
+
+	Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClose.Click
+		Me.Close()
+	End Sub
+
 End Class
