@@ -1,7 +1,11 @@
 ''' <summary>
-''' Placeholder until its issue lands: a plain form with the members its callers use.
+''' The Latin other forms (infinitives, participles, gerund, supine, imperatives) of esse, īre,
+''' velle and ferre, from LatinConjugationMiscESSE..FERRE; built by frmLatinVerbDrill.
 ''' </summary>
 Public Class frmLatinIrregularVerbsMisc
-    Inherits Form
+    Inherits frmLatinVerbDrill
 
+    Public Sub New()
+        MyBase.New("Misc", LatinVerbType.First, True)
+    End Sub
 End Class

@@ -1,7 +1,11 @@
 ''' <summary>
-''' Placeholder until its issue lands: a plain form with the members its callers use.
+''' The Latin subjunctive (present, imperfect, perfect, pluperfect; active and passive) of esse,
+''' īre, velle and ferre, from LatinConjugationSubjESSE..FERRE; built by frmLatinVerbDrill.
 ''' </summary>
 Public Class frmLatinIrregularVerbsSubj
-    Inherits Form
+    Inherits frmLatinVerbDrill
 
+    Public Sub New()
+        MyBase.New("Subj", LatinVerbType.First, True)
+    End Sub
 End Class

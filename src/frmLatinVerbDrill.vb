@@ -184,7 +184,14 @@ Public Class frmLatinVerbDrill
         If frmSollaNo.RemoveDiacritics(t.Text.ToLower) = frmSollaNo.RemoveDiacritics(Answers(t.Name).ToString.ToLower) Then
             t.BackColor = Color.LightGreen
             t.Text = Answers(t.Name).ToString
-            t.FindForm.GetNextControl(t, True).Focus()
+            ' Empty boxes of missing forms are passed over here: under Mono a focus chained
+            ' through their Enter events stops after two of them.
+            Dim n As Control = t.FindForm.GetNextControl(t, True)
+            Do While Answers.ContainsKey(n.Name) AndAlso Answers(n.Name).ToString = "" AndAlso n.Text = ""
+                n.BackColor = Color.LightGreen
+                n = t.FindForm.GetNextControl(n, True)
+            Loop
+            n.Focus()
         Else
             t.BackColor = Color.White
         End If

@@ -1,9 +1,11 @@
 ''' <summary>
-''' Placeholder until its issue lands: a plain form with the members its callers use.
+''' The Latin other forms (infinitives, participles, gerund, supine, imperatives) of the regular
+''' conjugation it is opened for, from LatinConjugationMisc1ST..4TH; built by frmLatinVerbDrill.
 ''' </summary>
 Public Class frmLatinVerbsMisc
-    Inherits Form
+    Inherits frmLatinVerbDrill
 
     Public Sub New(ByVal VerbType As LatinVerbType)
+        MyBase.New("Misc", VerbType, False)
     End Sub
 End Class

@@ -1,9 +1,12 @@
 ''' <summary>
-''' Placeholder until its issue lands: a plain form with the members its callers use.
+''' The Latin subjunctive (present, imperfect, perfect, pluperfect; active and passive) of the
+''' regular conjugation it is opened for, from LatinConjugationSubj1ST..4TH; built by
+''' frmLatinVerbDrill.
 ''' </summary>
 Public Class frmLatinVerbsSubj
-    Inherits Form
+    Inherits frmLatinVerbDrill
 
     Public Sub New(ByVal VerbType As LatinVerbType)
+        MyBase.New("Subj", VerbType, False)
     End Sub
 End Class

@@ -74,6 +74,7 @@ Public Class LatinTests
         Assert.Equal("green mūnīverint > _1stSingPresz", Type(f, "_3rdPlurFutPerf", "muniverint"))
         Dim shown = ShowAndClose(f)
         Assert.Equal(72, shown.Count)
+        Assert.DoesNotContain("?", shown)
         Assert.Equal({"mūniō", "mūniēbam", "mūniam", "mūnīvī", "mūnīveram", "mūnīverō", "mūnior", "mūniēbar", "mūniar", "mūnītus sum", "mūnītus eram", "mūnītus erō"}, Enumerable.Range(0, 12).Select(Function(i) shown(i * 6)))
     End Sub
 
@@ -90,5 +91,51 @@ Public Class LatinTests
         Dim shown = ShowAndClose(f)
         Assert.Equal({"eō", "īs", "it", "īmus", "ītis", "eunt"}, shown.Take(6))
         Assert.Equal({"?", "?", "ītur", "?", "?", "?"}.Select(Function(s) If(s = "?", "", s)), shown.Skip(36).Take(6))
+    End Sub
+    <Fact>
+    Public Sub SubjunctiveDrillLaysOutItsTablesColumns()
+        Dim f As Form = Open(Function() Ui.Main.SubjunctiveToolStripMenuItem2, "frmLatinVerbsSubj")
+        Assert.Equal("Latin Subjunctive (Third)", Ui.Run(Function() f.Text))
+        Ui.Run(Sub() CType(f.Controls("lstVerbs"), ListBox).SelectedIndex = 1)
+        Assert.Equal("green regam > _2ndSingPresentActive", Type(f, "_1stSingPresentActive", "regam"))
+        Assert.Equal("green rēxissent > _1stSingPresentPassive", Type(f, "_3rdPlurPluperfectActive", "rexissent"))
+        Dim shown = ShowAndClose(f)
+        Assert.Equal(48, shown.Count)
+        Assert.DoesNotContain("?", shown)
+        Assert.Equal({"regam", "regerem", "rēxerim", "rēxissem", "regar", "regerer", "rēctus sim", "rēctus essem"}, Enumerable.Range(0, 8).Select(Function(i) shown(i * 6)))
+    End Sub
+
+    <Fact>
+    Public Sub OtherFormsDrillPassesOverMissingForms()
+        Dim f As Form = Open(Function() Ui.Main.OtherFormsToolStripMenuItem, "frmLatinVerbsMisc")
+        Assert.Equal({"amāre (to love)", "laudāre (to praise)"}, Ui.Run(Function() CType(f.Controls("lstVerbs"), ListBox).Items.Cast(Of String).ToArray))
+        Ui.Run(Sub() CType(f.Controls("lstVerbs"), ListBox).SelectedIndex = 1)
+        ' No present passive or perfect active participle: their empty boxes are passed over.
+        Assert.Equal("green laudāns > PerfectParticiplePassive", Type(f, "PresentParticipleActive", "laudans"))
+        Assert.Equal("green laudandus > GerundActive", Type(f, "FutureParticiplePassive", "laudandus"))
+        Dim shown = ShowAndClose(f)
+        Assert.Equal({"laudāre", "laudārī", "laudāvisse", "laudātus esse"}, shown.Take(4))
+        Assert.Equal({"laudantō", "laudantor"}, shown.Skip(26))
+    End Sub
+
+    <Fact>
+    Public Sub IrregularSubjunctiveAndOtherFormsDrillTheFourVerbs()
+        Dim f As Form = Open(Function() Ui.Main.SubjunctiveToolStripMenuItem4, "frmLatinIrregularVerbsSubj")
+        Assert.Equal("green sim > _2ndSingPresentActive", Type(f, "_1stSingPresentActive", "sim"))
+        Ui.Run(Sub() CType(f.Controls("Frame1").Controls("rdVELLE"), RadioButton).Checked = True)
+        Assert.Equal("green vellēmus > _2ndPlurImperfectActive", Type(f, "_1stPlurImperfectActive", "vellemus"))
+        Assert.Equal({"velim", "velīs", "velit"}, ShowAndClose(f).Take(3))
+        f = Open(Function() Ui.Main.OtherFormsToolStripMenuItem4, "frmLatinIrregularVerbsMisc")
+        Ui.Run(Sub() CType(f.Controls("Frame1").Controls("rdFERRE"), RadioButton).Checked = True)
+        Assert.Equal("green fer > PresentImperative2ndSingPassive", Type(f, "PresentImperative2ndSingActive", "fer"))
+        Assert.Equal({"ferre", "ferrī", "tulisse", "lātus esse", "lātūrus esse", "lātum īrī"}, ShowAndClose(f).Take(6))
+    End Sub
+    <Fact>
+    Public Sub EveryRegularTableHoldsAtLeastTwoWords()
+        Dim tables = {"1ST", "2ND", "3RD", "4TH", "5TH"}.Select(Function(k) "LatinDeclension" & k).Concat(
+            From kind In {"Indic", "Subj", "Misc"} From k In {"1ST", "2ND", "3RD", "4TH"} Select "LatinConjugation" & kind & k)
+        For Each t As String In tables
+            Assert.True(Ui.Run(Function() CLng(New SQLiteCommand("SELECT COUNT(*) FROM " & t, Ui.Main.GrammarDatabase).ExecuteScalar())) >= 2, t)
+        Next
     End Sub
 End Class
