@@ -74,8 +74,9 @@ Public Class frmLatinVerbDrill
     End Sub
 
     ''' <summary>
-    ''' Lays out a captioned box per "Row Heading" column right of the list, with TabIndex in column
-    ''' order, sizes the form to fit and returns the lowest point used.
+    ''' Lays out a captioned box per "Row Heading" column right of the list, at most four headings to a
+    ''' band (the subjunctive's passive below its active), with TabIndex in column order; sizes the
+    ''' form to fit and returns the lowest point used.
     ''' </summary>
     Private Function BuildBoxes(ByVal MinBottom As Integer) As Integer
         Dim Rows As New List(Of String), Heads As New List(Of String), Cells As New List(Of String())
@@ -89,17 +90,19 @@ Public Class frmLatinVerbDrill
         ' "1stSing" reads "1st Sing", "FutureImperative3rdPlur" reads "Future Imperative 3rd Plur".
         Dim Caption As Func(Of String, String) = Function(s) System.Text.RegularExpressions.Regex.Replace(s, "(?<=[a-z])(?=[A-Z0-9])|(?<=[0-9])(?=[A-Z])", " ")
         Dim RowWidth As Integer = Rows.Max(Function(r) TextRenderer.MeasureText(Caption(r), Font).Width) + 8
-        Dim x0 As Integer = 175 + RowWidth, t As Integer = 1000
-        For Each s As String In Rows.Concat(Heads)
-            Dim Head As Boolean = Heads.Contains(s)
-            Controls.Add(New Label With {.Text = Caption(s), .TabIndex = t, .AutoSize = False, .Size = New Size(If(Head, 105, RowWidth), 16),
-                .Location = If(Head, New Point(x0 + Heads.IndexOf(s) * 108, 12), New Point(175, 35 + Rows.IndexOf(s) * 24))})
-            t += 1
+        Dim x0 As Integer = 175 + RowWidth, BandHeight As Integer = Rows.Count * 24 + 32, t As Integer = 1000
+        ' Place(head, row) is the top left of a box; row -1 is the heading's caption.
+        Dim Place As Func(Of Integer, Integer, Point) = Function(h, r) New Point(x0 + (h Mod 4) * 108, 12 + (h \ 4) * BandHeight + 20 + r * 24)
+        For h As Integer = 0 To Heads.Count - 1
+            Controls.Add(New Label With {.Text = Caption(Heads(h)), .TabIndex = t, .AutoSize = False, .Size = New Size(105, 16), .Location = Place(h, -1) + New Size(0, 4)})
+            For r As Integer = 0 To Rows.Count - 1
+                If h Mod 4 = 0 Then Controls.Add(New Label With {.Text = Caption(Rows(r)), .TabIndex = t + 1 + r, .AutoSize = False, .Size = New Size(RowWidth, 16), .Location = New Point(175, Place(h, r).Y + 3)})
+            Next
+            t += Rows.Count + 1
         Next
         t = 1
         For Each c As String() In Cells
-            Dim tb As New TextBox With {.Name = Key(c(0) & c(1)), .TabIndex = t, .Size = New Size(105, 20),
-                .Location = New Point(x0 + Heads.IndexOf(c(1)) * 108, 32 + Rows.IndexOf(c(0)) * 24)}
+            Dim tb As New TextBox With {.Name = Key(c(0) & c(1)), .TabIndex = t, .Size = New Size(105, 20), .Location = Place(Heads.IndexOf(c(1)), Rows.IndexOf(c(0)))}
             AddHandler tb.TextChanged, AddressOf Fields_Changed
             AddHandler tb.Enter, AddressOf Fields_Changed
             Controls.Add(tb)
@@ -107,8 +110,8 @@ Public Class frmLatinVerbDrill
         Next
         btnShowAnswers.TabIndex = t
         btnClose.TabIndex = t + 1
-        ClientSize = New Size(x0 + Heads.Count * 108 + 4, 100)
-        Return Math.Max(MinBottom, 32 + Rows.Count * 24)
+        ClientSize = New Size(x0 + Math.Min(Heads.Count, 4) * 108 + 4, 100)
+        Return Math.Max(MinBottom, 12 + ((Heads.Count + 3) \ 4) * BandHeight - 12)
     End Function
 
     Private Sub rds_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
