@@ -12,7 +12,7 @@ Public Class frmLatinVerbDrill
     ''' <summary>Table name endings of the four regular conjugations.</summary>
     Friend Shared ReadOnly Suffix() As String = {"1ST", "2ND", "3RD", "4TH"}
 
-    ' "Subj" or "Misc": the tables read are LatinConjugation & Kind & Suffix or irregular verb.
+    ' "Subj" or "Misc": the tables read are "LatinConjugation" & Kind & a Suffix or an irregular verb.
     Private ReadOnly Kind As String
     Private ReadOnly VerbType As LatinVerbType
     Private ReadOnly Irregular As Boolean
@@ -65,11 +65,7 @@ Public Class frmLatinVerbDrill
         If Irregular Then
             CType(Side.Controls("rdESSE"), RadioButton).Checked = True
         Else
-            Do While Not rs.EOF
-                lstVerbs.Items.Add(rs("Infinitive").Value.ToString & " (" & rs("English").Value.ToString & ")")
-                rs.MoveNext()
-            Loop
-            If lstVerbs.Items.Count > 0 Then lstVerbs.SelectedIndex = 0
+            FillVerbList(lstVerbs, rs)
         End If
     End Sub
 
@@ -127,15 +123,12 @@ Public Class frmLatinVerbDrill
         ShowVerb(lstVerbs.SelectedIndex)
     End Sub
 
-    ''' <summary>Loads the answers of the row at the given place (the list holds the rows in table order).</summary>
+    ''' <summary>Loads the answers of the verb at the given place in the list.</summary>
     Private Sub ShowVerb(ByVal Row As Integer)
         ClearingAll = True
         ClearBoxes(Controls)
         ClearingAll = False
-        rs = OpenTable(Me, CurrentTable)
-        For i As Integer = 1 To Row
-            rs.MoveNext()
-        Next
+        rs = OpenTable(Me, CurrentTable, Row)
         Answers = ReadAnswers(rs)
     End Sub
 
@@ -153,10 +146,27 @@ Public Class frmLatinVerbDrill
         Me.Close()
     End Sub
 
-    ''' <summary>All rows of a grammar table, in the order of their Infinitive.</summary>
-    Friend Shared Function OpenTable(ByVal f As Form, ByVal Table As String) As SQLiteDAOReplacement
-        Return SQLiteDAOReplacement.Open(CType(f.Owner, frmSollaNo).GrammarDatabase, "SELECT * FROM " & Table & " ORDER BY Infinitive")
+    ''' <summary>
+    ''' All rows of a grammar table in the order of their Infinitive, standing on the row at the given
+    ''' place (the verb lists hold the rows in this order).
+    ''' </summary>
+    Friend Shared Function OpenTable(ByVal f As Form, ByVal Table As String, Optional ByVal Row As Integer = 0) As SQLiteDAOReplacement
+        Dim rs As SQLiteDAOReplacement = SQLiteDAOReplacement.Open(CType(f.Owner, frmSollaNo).GrammarDatabase, "SELECT * FROM " & Table & " ORDER BY Infinitive")
+        For i As Integer = 1 To Row
+            rs.MoveNext()
+        Next
+        Return rs
     End Function
+
+    ''' <summary>Lists the verbs as "infinitive (English)" in table order and selects the first.</summary>
+    Friend Shared Sub FillVerbList(ByVal lst As ListBox, ByVal rs As SQLiteDAOReplacement)
+        lst.Items.Clear()
+        Do While Not rs.EOF
+            lst.Items.Add(rs("Infinitive").Value.ToString & " (" & rs("English").Value.ToString & ")")
+            rs.MoveNext()
+        Loop
+        If lst.Items.Count > 0 Then lst.SelectedIndex = 0
+    End Sub
 
     ''' <summary>
     ''' The box name of a column: spaces removed, and "_" before a leading digit, since control names

@@ -143,35 +143,21 @@ Partial Friend Class frmLatinVerbsIndic
 		Next
 		' The enum names First..Fourth are also the resource keys.
 		Me.Text = Me.Text & " (" & frmSollaNo.GeneralStrings.GetString(VerbType.ToString) & ")"
-		FillVerbList()
+		frmLatinVerbDrill.FillVerbList(lstVerbs, OpenVerbs())
 	End Sub
 
 	''' <summary>
-	''' Every verb of the conjugation the form was opened for, e.g. from LatinConjugationIndic1ST.
+	''' The verbs of the conjugation the form was opened for (e.g. LatinConjugationIndic1ST), standing
+	''' on the one at the given place in the list.
 	''' </summary>
-	Private Function OpenVerbs() As SQLiteDAOReplacement
-		Return frmLatinVerbDrill.OpenTable(Me, "LatinConjugationIndic" & frmLatinVerbDrill.Suffix(VerbType))
+	Private Function OpenVerbs(Optional ByVal Row As Integer = 0) As SQLiteDAOReplacement
+		Return frmLatinVerbDrill.OpenTable(Me, "LatinConjugationIndic" & frmLatinVerbDrill.Suffix(VerbType), Row)
 	End Function
-
-	Private Sub FillVerbList()
-		lstVerbs.Items.Clear()
-		rs = OpenVerbs()
-		Do While Not rs.EOF
-			lstVerbs.Items.Add(rs("Infinitive").Value.ToString & " (" & rs("English").Value.ToString & ")")
-			rs.MoveNext()
-		Loop
-		rs.Close()
-		If lstVerbs.Items.Count > 0 Then lstVerbs.SelectedIndex = 0
-	End Sub
 
 	Private Sub lstVerbs_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lstVerbs.SelectedIndexChanged
 		If lstVerbs.SelectedIndex = -1 Then Exit Sub
 		ClearAll()
-		' The list holds the rows in the same order, so the selected verb's row is found by counting.
-		rs = OpenVerbs()
-		For i As Integer = 1 To lstVerbs.SelectedIndex
-			rs.MoveNext()
-		Next
+		rs = OpenVerbs(lstVerbs.SelectedIndex)
 		Answers = frmLatinVerbDrill.ReadAnswers(rs)
 	End Sub
 
