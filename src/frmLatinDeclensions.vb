@@ -89,9 +89,8 @@ Friend Class frmLatinDeclensions
             ' nested call also matches and moves focus to the same next control.
             t.Text = Answers.Item(t.Name).ToString()
 
-            ' Moving focus fires Enter on the next box, so a box that is already correct, or whose
-            ' form is "----", is checked and passed over too.
-            Me.GetNextControl(t, True).Focus()
+            ' Focus moves on in tab order, passing over the empty boxes of "----" forms.
+            frmLatinVerbDrill.FocusNext(t, Answers)
 
         Else
             t.BackColor = Color.White

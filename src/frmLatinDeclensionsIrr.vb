@@ -49,7 +49,7 @@ Friend Class frmLatinDeclensionsIrr
             TxtBox.Text = Answers.Item(TxtBox.Name).ToString()
             ' Focus moves in tab order, so the tab order of the text boxes sets the drill
             ' sequence.
-            GetNextControl(TxtBox, True).Focus()
+            frmLatinVerbDrill.FocusNext(TxtBox, Answers)
         Else
             TxtBox.BackColor = Color.White
         End If

@@ -80,7 +80,7 @@ Partial Friend Class frmLatinIrregularVerbsIndic
             c.Text = Answers.Item(c.Name).ToString.ToString
             ' Focus follows the tab order, so the order of the boxes on the form sets the path
             ' through the drill.
-            Me.GetNextControl(c, True).Focus()
+            frmLatinVerbDrill.FocusNext(c, Answers)
         Else
             c.BackColor = Color.White
         End If

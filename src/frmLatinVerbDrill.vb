@@ -190,24 +190,31 @@ Public Class frmLatinVerbDrill
 
     ''' <summary>
     ''' A box whose text matches its form, ignoring case and diacritics, turns green, shows the stored
-    ''' form and hands the focus on in tab order (so boxes of missing forms are passed over).
+    ''' form and hands the focus on.
     ''' </summary>
     Friend Shared Sub CheckAnswer(ByVal t As TextBox, ByVal Answers As Hashtable)
         If Answers Is Nothing OrElse Not Answers.ContainsKey(t.Name) Then Exit Sub
         If frmSollaNo.RemoveDiacritics(t.Text.ToLower) = frmSollaNo.RemoveDiacritics(Answers(t.Name).ToString.ToLower) Then
             t.BackColor = Color.LightGreen
             t.Text = Answers(t.Name).ToString
-            ' Empty boxes of missing forms are passed over here: under Mono a focus chained
-            ' through their Enter events stops after two of them.
-            Dim n As Control = t.FindForm.GetNextControl(t, True)
-            Do While Answers.ContainsKey(n.Name) AndAlso Answers(n.Name).ToString = "" AndAlso n.Text = ""
-                n.BackColor = Color.LightGreen
-                n = t.FindForm.GetNextControl(n, True)
-            Loop
-            n.Focus()
+            FocusNext(t, Answers)
         Else
             t.BackColor = Color.White
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Hands the focus on in tab order from a box answered right, passing over (and marking green) the
+    ''' empty boxes of missing forms: under Mono a focus chained through their Enter events from within
+    ''' TextChanged stops short.
+    ''' </summary>
+    Friend Shared Sub FocusNext(ByVal t As Control, ByVal Answers As Hashtable)
+        Dim n As Control = t.FindForm.GetNextControl(t, True)
+        Do While Answers.ContainsKey(n.Name) AndAlso Answers(n.Name).ToString = "" AndAlso n.Text = ""
+            n.BackColor = Color.LightGreen
+            n = t.FindForm.GetNextControl(n, True)
+        Loop
+        n.Focus()
     End Sub
 
     Friend Shared Sub ShowAnswers(ByVal Boxes As Control.ControlCollection, ByVal Answers As Hashtable)

@@ -52,9 +52,9 @@ Public Class LatinTests
         Dim f As Form = Open(Function() Ui.Main.IrregularDeclensionsToolStripMenuItem, "frmLatinDeclensionsIrr")
         Assert.Equal("green illīus > DatSingM", Type(f, "GenSingM", "illius"))
         Ui.Run(Sub() CType(f.Controls("Frame1").Controls("rdREFLEXIVE"), RadioButton).Checked = True)
-        ' The reflexive has no nominative: entering its empty box passes on to the genitive.
+        ' The reflexive has no nominative: its empty boxes are passed over.
         Assert.Equal("green  > GenSingM", Type(f, "NomSingM", ""))
-        Assert.Equal("green sē > NomSingF", Type(f, "AblSingM", "se"))
+        Assert.Equal("green sē > GenPlurM", Type(f, "AblSingN", "se"))
         Ui.Run(Sub() CType(f.Controls("Frame1").Controls("rdHIC"), RadioButton).Checked = True)
         Assert.Equal("green haec > GenSingF", Type(f, "NomSingF", "haec"))
         Dim shown = ShowAndClose(f)
