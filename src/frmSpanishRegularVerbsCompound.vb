@@ -1,9 +1,11 @@
 ''' <summary>
-''' Placeholder until its issue lands: a plain form with the members its callers use.
+''' The seven compound tenses of one Spanish ending group, drilled on the verbs of table
+''' SpanishCompoundAR, SpanishCompoundER or SpanishCompoundIR (see frmVerbDrill).
 ''' </summary>
 Public Class frmSpanishRegularVerbsCompound
-    Inherits Form
+    Inherits frmVerbDrill
 
     Public Sub New(ByVal VerbType As SpanishVerbType)
+        MyBase.New(frmSollaNo.GeneralStrings.GetString("Spanish") & " " & VerbType.ToString & " " & CompoundTenses, "SpanishCompound" & VerbType.ToString, Nothing, SpanishPronouns)
     End Sub
 End Class
