@@ -81,12 +81,12 @@ Public Class frmFormDrill
         Dim cmdGetAWord As SQLiteCommand = New SQLiteCommand("SELECT * FROM Grammar WHERE Language = @Language ORDER BY (RIGHT-WRONG) LIMIT 30", VocabForm.VocabDatabase)
         cmdGetAWord.Parameters.AddWithValue("@Language", VocabForm.cmbLang.Text)
         ' COUNT(*) returns one row, so LIMIT does not cap it; Math.Min keeps the bound within 30,
-        ' e.g. 50 rows give 30 and 12 give 11.
+        ' e.g. 50 rows give 30 and 12 give 12. Reading that many rows lands on the chosen one.
         Dim cmdGetCount As SQLiteCommand = New SQLiteCommand("SELECT COUNT(*) FROM Grammar WHERE Language = @Language ORDER BY (RIGHT-WRONG) LIMIT 30", VocabForm.VocabDatabase)
         cmdGetCount.Parameters.AddWithValue("@Language", VocabForm.cmbLang.Text)
         Dim rdrGetAWord As SQLiteDataReader = cmdGetAWord.ExecuteReader
         Dim intWordCount As Integer = Integer.Parse(cmdGetCount.ExecuteScalar.ToString)
-        Dim intWord As Integer = VocabForm.RandomGenerator.GetNext(0, Math.Min(30, intWordCount - 1))
+        Dim intWord As Integer = VocabForm.RandomGenerator.GetNext(1, Math.Min(30, intWordCount))
         For i As Integer = 0 To intWord - 1
             rdrGetAWord.Read()
         Next
@@ -108,7 +108,7 @@ Public Class frmFormDrill
             cmdGetOptionCount.Parameters.AddWithValue("@Language", VocabForm.cmbLang.Text)
             Dim rdrGetAnOption As SQLiteDataReader = cmdGetAnOption.ExecuteReader
             Dim intOptionCount As Integer = Integer.Parse(cmdGetOptionCount.ExecuteScalar.ToString)
-            Dim intOption As Integer = VocabForm.RandomGenerator.GetNext(0, intWordCount - 1)
+            Dim intOption As Integer = VocabForm.RandomGenerator.GetNext(1, intWordCount)
             For i As Integer = 0 To intOption - 1
                 rdrGetAnOption.Read()
             Next
