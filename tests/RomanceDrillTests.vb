@@ -33,7 +33,8 @@ Public Class RomanceDrillTests
 
     Private Shared Sub Close(ByVal f As Form)
         Ui.Run(Sub() CType(f.Controls("btnClose"), Button).PerformClick())
-        Ui.WaitFor(Function() Ui.Run(Function() f.IsDisposed OrElse Not f.Visible))
+        Ui.WaitFor(Function() Ui.Run(Function() Not f.Visible))
+        Ui.Run(Sub() f.Dispose())
     End Sub
 
     Private Shared Function AnswerBoxes(ByVal f As Form) As List(Of TextBox)
@@ -113,7 +114,8 @@ Public Class RomanceDrillTests
             Assert.Equal(1L, CLng(Ui.Sql("SELECT COUNT(*) FROM Grammar WHERE Language = @p0 AND L1 = @p1", language, Ui.Run(Function() question.Text))))
         Finally
             Ui.Run(Sub() CType(f.Controls("Button1"), Button).PerformClick())
-            Ui.WaitFor(Function() Ui.Run(Function() f.IsDisposed OrElse Not f.Visible))
+            Ui.WaitFor(Function() Ui.Run(Function() Not f.Visible))
+            Ui.Run(Sub() f.Dispose())
             Ui.Run(Sub() Ui.Main.cmbLang.Text = oldLanguage)
         End Try
     End Sub
