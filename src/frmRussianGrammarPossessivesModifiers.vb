@@ -1,7 +1,10 @@
 ''' <summary>
-''' Placeholder until its issue lands: a plain form with the members its callers use.
+''' The Russian possessives and modifiers drill: their forms by case and gender/number.
 ''' </summary>
 Public Class frmRussianGrammarPossessivesModifiers
-    Inherits Form
+    Inherits frmRussianGrammarDrill
 
+    Public Sub New()
+        MyBase.New("frmRussianGrammarPossessivesModifiers", "Russian Possessives and Modifiers", "RussianGrammarPossessivesModifiers", "nommasc", New String() {"english"}, GenderHeaders, CaseRows(GenderSuffixes))
+    End Sub
 End Class
