@@ -63,8 +63,8 @@ Public Class frmRussianGrammarDrill
             For i = 0 To columns.Length - 1
                 Dim tb As New TextBox With {.Name = columns(i)}
                 AddControl(tb, 345 + i * 115, y, 110, 20)
-                AddHandler tb.TextChanged, AddressOf txtFields_TextChanged
-                AddHandler tb.Enter, AddressOf txtFields_TextChanged
+                AddHandler tb.TextChanged, AddressOf txtFields_Check
+                AddHandler tb.Enter, AddressOf txtFields_Check
                 txtFields.Add(tb)
             Next
             widest = Math.Max(widest, columns.Length)
@@ -133,7 +133,7 @@ Public Class frmRussianGrammarDrill
         If own IsNot Nothing Then own.Text = row(sItemColumn).ToString
     End Sub
 
-    Private Sub txtFields_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtFields_Check(ByVal sender As Object, ByVal e As EventArgs)
         If REVEALING Then Exit Sub
         Dim tb As TextBox = CType(sender, TextBox)
         If TagValues.Contains(tb.Name) Then

@@ -96,7 +96,7 @@ Public Class RussianTests
 
     <Fact>
     Public Sub AdjectivesDrillByCaseAndGender()
-        Drill(Function() Ui.Main.AdjectivesToolStripMenuItem, "frmRussianGrammarAdj", 3, "синий — dark blue", "accfem=синюю", "genplur=синиx", "instplur=синими")
+        Drill(Function() Ui.Main.AdjectivesToolStripMenuItem, "frmRussianGrammarAdj", 3, "синий — dark blue", "accfem=синюю", "genplur=синых", "instplur=синими")
     End Sub
 
     <Fact>
