@@ -137,8 +137,9 @@ Public Class clsVersionUpgrades
 #Region "Grammar Stuff"
     Private Sub UpdateToGrammarV521()
         ' Each line holds one form: infinitive in field 2, column number in field 3, value in
-        ' field 5. Lines of one verb must be consecutive.
-        Dim lines = GetFileContents("ver521-GrammarUpdate.txt")
+        ' field 5. Lines of one verb must be consecutive. A verb is written when the next one
+        ' starts, so an empty line is added after the last.
+        Dim lines = GetFileContents("ver521-GrammarUpdate.txt").Concat({vbTab & vbTab & vbTab})
         'Data contained in this file:
         'Table Name	Infinitive	Conjugation	Type	Aspect	Present 1	Present 2	Present 3	Present 4	Present 5	Present 6	Past/Fem	Past/Mas	Past/Neu	Past/Plu	Future 1	Future 2	Future 3	Future 4	Future 5	Future 6	Subjunctive/Mas	Subjunctive/Neu	Subjunctive/Fem	Subjunctive/Plu	Imperative1	Imperative2	Participle1	Participle2	Participle3	Participle4	Verbal Adverb	Pair Aspect Word	Pair Aspect Word:
         '"Verbs "	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	""	"" 

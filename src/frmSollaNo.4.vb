@@ -130,8 +130,8 @@ Partial Public Class frmSollaNo
 
             If TestMissedColumnReader.Read() Then
                 Dim c As String = TestMissedColumnReader("MatchingMode").ToString()
-                c = TestMissedColumnReader("ARGB").ToString()
-                c = TestMissedColumnReader("QRGB").ToString()
+                c = TestMissedColumnReader("MatchingARGB").ToString()
+                c = TestMissedColumnReader("MatchingQRGB").ToString()
             End If
         Catch ex As Exception
             If TypeOf ex Is IndexOutOfRangeException Then

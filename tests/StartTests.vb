@@ -6,20 +6,20 @@ Imports System.Threading
 ''' </summary>
 Public Class StartTests
 
-    Private Shared Function Shell(ByVal args As String) As String
+    Friend Shared Function Shell(ByVal args As String) As String
         Dim p As Process = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim output As String = p.StandardOutput.ReadToEnd()
         p.WaitForExit()
         Return output.Trim()
     End Function
 
-    Private Shared Function StartProgram(ByVal home As String) As Process
+    Friend Shared Function StartProgram(ByVal home As String) As Process
         Dim info As New ProcessStartInfo("mono", """" & GetType(frmSollaNo).Assembly.Location & """") With {.UseShellExecute = False}
         info.EnvironmentVariables("HOME") = home
         Return Process.Start(info)
     End Function
 
-    Private Shared Function WaitForWindow(ByVal title As String) As String
+    Friend Shared Function WaitForWindow(ByVal title As String) As String
         Dim window As String = ""
         Ui.WaitFor(Function()
                        window = Shell("search --name """ & title & """").Split(ControlChars.Lf).FirstOrDefault()
