@@ -1,7 +1,187 @@
+Imports System.Data.SQLite
+
 ''' <summary>
-''' Placeholder until its issue lands: a plain form with the members its callers use.
+''' What learning and mastering share: one word of the main window's selected stack at a time, the
+''' fonts and the first language's name from Settings, the word's recording, the answer bookkeeping
+''' and the progress. The form must be shown with frmSollaNo as its owner. When no word is left to
+''' mark it closes and the owner congratulates.
 ''' </summary>
-Public Class frmLearning
+Public MustInherit Class frmStudy
     Inherits Form
 
+    ''' <summary>Right answers in a row that mark a word (SetLastTry takes 1 to 5).</summary>
+    Protected Const NumCorrectForMark As Integer = 3
+
+    Protected ReadOnly IsLearningOtherwiseMastering As Boolean
+    Protected VocabForm As frmSollaNo
+    Protected CurrentWord As clsVocabWord
+    Protected L1Font As New Font("Microsoft Sans Serif", 12)
+    Protected L2Font As Font = L1Font
+    Private SoundPath As String = ""
+    Private AllMarked As Boolean = False
+
+    Friend lblQuestionLang As New Label
+    Friend lblWord As New Label
+    Friend lblAnswerLang As New Label
+    Friend lblResult As New Label
+    Friend lblProgress As New Label
+    Friend pbProgress As New ProgressBar
+    Friend WithEvents btnPlay As New Button
+
+    Protected Sub New(ByVal IsLearningOtherwiseMastering As Boolean)
+        Me.IsLearningOtherwiseMastering = IsLearningOtherwiseMastering
+        Me.Name = Me.GetType.Name
+        Me.ClientSize = New Size(420, 352)
+        Me.FormBorderStyle = FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.StartPosition = FormStartPosition.CenterParent
+        lblQuestionLang.SetBounds(12, 12, 396, 20)
+        lblWord.SetBounds(12, 34, 350, 40)
+        lblWord.BorderStyle = BorderStyle.Fixed3D
+        lblWord.TextAlign = ContentAlignment.MiddleCenter
+        btnPlay.SetBounds(368, 34, 40, 40)
+        btnPlay.Text = "♪"
+        lblAnswerLang.SetBounds(12, 84, 396, 20)
+        lblResult.SetBounds(12, 290, 396, 24)
+        pbProgress.SetBounds(12, 322, 280, 20)
+        lblProgress.SetBounds(298, 322, 110, 20)
+        Me.Controls.AddRange(New Control() {lblQuestionLang, lblWord, btnPlay, lblAnswerLang, lblResult, pbProgress, lblProgress})
+    End Sub
+
+    ''' <summary>Puts CurrentWord into the question and answer controls.</summary>
+    Protected MustOverride Sub ShowWord()
+
+    Private Sub frmStudy_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        VocabForm = CType(Me.Owner, frmSollaNo)
+        Dim L1Name As String = "English"
+        ' A missing Settings row or column keeps the defaults, as in frmEditStack.
+        Try
+            Dim Reader As SQLiteDataReader = New SQLiteCommand("SELECT * FROM Settings", VocabForm.VocabDatabase).ExecuteReader
+            If Reader.Read Then
+                L1Name = Reader.Item("L1Name").ToString
+                L1Font = New Font(Reader.Item("FontName").ToString, Single.Parse(Reader.Item("FontSize").ToString))
+                Try
+                    L2Font = New Font(Reader.Item("FontNameAnswers").ToString, Single.Parse(Reader.Item("FontSizeAnswers").ToString))
+                Catch
+                    L2Font = L1Font
+                End Try
+            End If
+            Reader.Close()
+        Catch
+        End Try
+
+        ' Learning asks the target word with L1 choices; mastering asks the L1 word for the typed
+        ' target word.
+        Dim Languages() As String = {VocabForm.cmbLang.Text & ":", L1Name & ":"}
+        If Not IsLearningOtherwiseMastering Then Array.Reverse(Languages)
+        lblQuestionLang.Text = Languages(0)
+        lblAnswerLang.Text = Languages(1)
+        lblWord.Font = IIf(IsLearningOtherwiseMastering, L2Font, L1Font)
+        Me.Text = frmSollaNo.GeneralStrings.GetString(IIf(IsLearningOtherwiseMastering, "CurrentlyLearning", "CurrentlyMastering").ToString) & " - " & VocabForm.dgvStacks.SelectedRows(0).Cells(0).Value.ToString
+        NextWord()
+    End Sub
+
+    ''' <summary>
+    ''' Picks the next word still to be marked (FindRandomWord honours DoNotPickFromLastX) and
+    ''' shows it, or closes once every word is marked.
+    ''' </summary>
+    Protected Sub NextWord()
+        Try
+            CurrentWord = VocabForm.FindRandomWord(IsLearningOtherwiseMastering, True)
+        Catch ex As AllWordsLearnedException
+            AllMarked = True
+            Me.Close()
+            Exit Sub
+        End Try
+        VocabForm.MarkWordShown(CurrentWord.ID)
+        SoundPath = FindRecording(CurrentWord.Foreign)
+        btnPlay.Visible = SoundPath <> ""
+        ShowWord()
+        pbProgress.Value = CInt(Math.Min(100, VocabForm.CountProgress(IsLearningOtherwiseMastering)))
+        lblProgress.Text = frmSollaNo.GeneralStrings.GetString("WordsLeftinPhase") & ": " & VocabForm.CountUnmarkedWords(IsLearningOtherwiseMastering).ToString
+    End Sub
+
+    ''' <summary>
+    ''' The recording's path from the sounds index of the language listed in the main window, or ""
+    ''' when there is none.
+    ''' </summary>
+    Private Function FindRecording(ByVal word As String) As String
+        Try
+            Dim cmd As New SQLiteCommand("SELECT path FROM sounds WHERE word = @word", VocabForm.SoundDB)
+            cmd.Parameters.AddWithValue("@word", word)
+            Dim found As Object = cmd.ExecuteScalar
+            If found IsNot Nothing Then Return found.ToString
+        Catch
+        End Try
+        Return ""
+    End Function
+
+    Protected Sub PlayRecording() Handles btnPlay.Click
+        If SoundPath <> "" Then VocabForm.PlaySound(SoundPath)
+    End Sub
+
+    ''' <summary>Records the answer to the current word, shows the outcome and moves on.</summary>
+    Protected Sub Answer(ByVal Correct As Boolean)
+        VocabForm.SetLastTry(IsLearningOtherwiseMastering, CurrentWord.ID, Correct, NumCorrectForMark)
+        If Correct Then
+            lblResult.ForeColor = Color.Green
+            lblResult.Text = frmSollaNo.GeneralStrings.GetString("Correct")
+        Else
+            lblResult.ForeColor = Color.Red
+            lblResult.Text = CurrentWord.Foreign & " = " & CurrentWord.English
+        End If
+        NextWord()
+    End Sub
+
+    ''' <summary>
+    ''' The congratulation is posted to the owner, so it comes once this form is hidden, not from
+    ''' inside its close.
+    ''' </summary>
+    Private Sub frmStudy_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        If Not AllMarked Then Exit Sub
+        If IsLearningOtherwiseMastering Then
+            VocabForm.BeginInvoke(New MethodInvoker(AddressOf VocabForm.NotifyAllLearned))
+        Else
+            VocabForm.BeginInvoke(New MethodInvoker(AddressOf VocabForm.NotifyAllMastered))
+        End If
+    End Sub
+End Class
+
+''' <summary>
+''' Learning: the target word is shown (and its recording played) and the learner picks its
+''' translation among words of the same stack.
+''' </summary>
+Public Class frmLearning
+    Inherits frmStudy
+
+    Friend btnChoices As New List(Of Button)
+
+    Public Sub New()
+        MyBase.New(True)
+        For i As Integer = 0 To 4
+            Dim b As New Button
+            b.SetBounds(12, 106 + i * 36, 396, 32)
+            AddHandler b.Click, AddressOf btnChoice_Click
+            btnChoices.Add(b)
+            Me.Controls.Add(b)
+        Next
+    End Sub
+
+    Protected Overrides Sub ShowWord()
+        lblWord.Text = CurrentWord.Foreign
+        Dim Choices As New ArrayList
+        VocabForm.FindRandomWords(True, Choices, btnChoices.Count - 1, False, CurrentWord)
+        Choices.Insert(VocabForm.RandomGenerator.GetNext(0, Choices.Count), CurrentWord)
+        For i As Integer = 0 To btnChoices.Count - 1
+            btnChoices(i).Font = L1Font
+            btnChoices(i).Text = CType(Choices(i), clsVocabWord).English
+        Next
+        PlayRecording()
+    End Sub
+
+    ''' <summary>Matches on text, so a choice showing the same translation counts as right.</summary>
+    Private Sub btnChoice_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Answer(CType(sender, Button).Text = CurrentWord.English)
+    End Sub
 End Class

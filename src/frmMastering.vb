@@ -1,7 +1,31 @@
 ''' <summary>
-''' Placeholder until its issue lands: a plain form with the members its callers use.
+''' Mastering: the L1 word is shown and the learner types the target word, compared ignoring case
+''' and accents; the recording plays once the answer is given.
 ''' </summary>
 Public Class frmMastering
-    Inherits Form
+    Inherits frmStudy
 
+    Friend txtAnswer As New TextBox
+    Friend WithEvents btnCheck As New Button
+
+    Public Sub New()
+        MyBase.New(False)
+        txtAnswer.SetBounds(12, 106, 300, 28)
+        btnCheck.SetBounds(318, 105, 90, 30)
+        btnCheck.Text = "OK"
+        Me.Controls.AddRange(New Control() {txtAnswer, btnCheck})
+        Me.AcceptButton = btnCheck
+    End Sub
+
+    Protected Overrides Sub ShowWord()
+        lblWord.Text = CurrentWord.English
+        txtAnswer.Font = L2Font
+        txtAnswer.Text = ""
+        txtAnswer.Focus()
+    End Sub
+
+    Private Sub btnCheck_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCheck.Click
+        PlayRecording()
+        Answer(frmSollaNo.RemoveDiacritics(txtAnswer.Text.Trim.ToLower) = frmSollaNo.RemoveDiacritics(CurrentWord.Foreign.Trim.ToLower))
+    End Sub
 End Class

@@ -390,7 +390,7 @@ Public Partial Class frmSollaNo
                 ' leave nothing to pick, so only the most recent one or two tested words of this
                 ' stack are compared.
                 Dim CmdLastTested As New SQLiteCommand("SELECT * FROM LastTestedWords INNER JOIN Words ON Words.ID = LAstTestedWords.WordID WHERE " &
-                                              "Words.StackID = @StackID Order By TestTime DESC", VocabDatabase)
+                                              "Words.StackID = @StackID Order By TestTime DESC, LastTestedWords.rowid DESC", VocabDatabase)
                 ' Cell 5 of the selected stack row holds the stack ID, so a stack row must be
                 ' selected before this runs.
                 CmdLastTested.Parameters.AddWithValue("@StackID", dgvStacks.SelectedRows.Item(0).Cells(5).Value)
@@ -438,7 +438,7 @@ Public Partial Class frmSollaNo
                 End If
             Else
                 Dim CmdLastTested As New SQLiteCommand("SELECT * FROM LastTestedWords INNER JOIN Words ON Words.ID = LAstTestedWords.WordID WHERE " &
-                                              "Words.StackID = @StackID Order By TestTime DESC", VocabDatabase)
+                                              "Words.StackID = @StackID Order By TestTime DESC, LastTestedWords.rowid DESC", VocabDatabase)
                 CmdLastTested.Parameters.AddWithValue("@StackID", dgvStacks.SelectedRows.Item(0).Cells(5).Value)
                 Dim DR2 As SQLiteDataReader = CmdLastTested.ExecuteReader
                 ' Walks the newest history rows, at most LastTimesNum of them. A match among them
@@ -590,7 +590,7 @@ Public Partial Class frmSollaNo
         CmdTraining.ExecuteNonQuery()
 
         ' DATETIME('NOW') is UTC in SQLite. These rows are what WordIsTestable reads, newest first
-        ' by TestTime.
+        ' by TestTime, then by insertion order (TestTime holds whole seconds).
         Dim CmdLastTested As New SQLiteCommand("INSERT INTO LastTestedWords (WordID, TestTime) VALUES (" & wordID.ToString &
                                                ", DATETIME('NOW'))", VocabDatabase)
         CmdLastTested.ExecuteNonQuery()
