@@ -14,6 +14,10 @@ Public Class frmMastering
         btnCheck.SetBounds(318, 105, 90, 30)
         btnCheck.Text = "OK"
         Me.Controls.AddRange(New Control() {txtAnswer, btnCheck})
+        lblResult.Top = 146
+        pbProgress.Top = 178
+        lblProgress.Top = 178
+        Me.ClientSize = New Size(420, 210)
         Me.AcceptButton = btnCheck
     End Sub
 
