@@ -426,9 +426,14 @@ Partial Public Class frmSollaNo
         Static frmMatchingGameChild As frmMatchingGame
         If Not frmMatchingGameChild Is Nothing AndAlso Not frmMatchingGameChild.IsDisposed Then frmMatchingGameChild.Close()
         ' The False, True, True arguments mean: filter out Mastered words, prefer testable words,
-        ' and fall back to all non-perfect words if none are testable. Any exception from the read
-        ' is not caught here.
-        Dim wal_ As ArrayList = DumpSelectedStacksToWordArrayList(False, True, True)
+        ' and fall back to all non-perfect words if none are testable. A read that throws for too
+        ' few words leaves the list empty, so the message below shows.
+        Dim wal_ As New ArrayList
+        Try
+            wal_ = DumpSelectedStacksToWordArrayList(False, True, True)
+        Catch ex As MinimumWordsException
+        Catch ex As AllWordsLearnedException
+        End Try
         ' The matching game needs at least 18 word pairs, so fewer than 18 shows a message and
         ' nothing opens.
         If wal_.Count() < 18 Then wal_.Clear() : MsgBox(GeneralStrings.GetString("Need18WordsForWordMatch"), MsgBoxStyle.Information, GeneralStrings.GetString("NotEnoughWords")) : Return
