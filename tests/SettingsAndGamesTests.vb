@@ -152,8 +152,9 @@ Public Class SettingsAndGamesTests
         Ui.Post(Sub() Ui.Main.PlayWordMatchToolStripMenuItem.PerformClick())
         Assert.Contains(frmSollaNo.GeneralStrings.GetString("Need18WordsForWordMatch"), Ui.AnswerMessage())
         ' Fewer than 8 words, all mastered: the word list is read with the fallback, which throws.
-        Ui.Sql("UPDATE Words SET Learned = 1, Mastered = 1 WHERE ID IN (SELECT ID FROM Words WHERE StackID = @p0 LIMIT 12)", small)
-        Ui.SelectStack("Matchese", small)
+        Dim done As Long = Ui.AddStack("Done", "Matchese", 5)
+        Ui.Sql("UPDATE Words SET Learned = 1, Mastered = 1 WHERE StackID = @p0", done)
+        Ui.SelectStack("Matchese", done)
         Ui.Post(Sub() Ui.Main.PlayWordMatchToolStripMenuItem.PerformClick())
         Assert.Contains(frmSollaNo.GeneralStrings.GetString("Need18WordsForWordMatch"), Ui.AnswerMessage())
 
