@@ -78,13 +78,13 @@ Public Class frmSettings
 
         btnOK.Text = "OK"
         btnCancel.Text = "Cancel"
-        btnOK.Location = New Point(280, NextTop + 8)
-        btnCancel.Location = New Point(362, NextTop + 8)
+        btnOK.Location = New Point(350, NextTop + 8)
+        btnCancel.Location = New Point(432, NextTop + 8)
         Controls.Add(btnOK)
         Controls.Add(btnCancel)
         AcceptButton = btnOK
         CancelButton = btnCancel
-        ClientSize = New Size(450, NextTop + 42)
+        ClientSize = New Size(520, NextTop + 42)
     End Sub
 
     ''' <summary>

@@ -114,8 +114,8 @@ Public Class SettingsAndGamesTests
 
     <Fact>
     Public Sub MiniTrainerAsksTheSelectedStacksAndRecordsAnswers()
-        Dim first As Long = Ui.AddStack("Mini a", "Minilang", 4)
-        Dim second As Long = Ui.AddStack("Mini b", "Minilang", 4)
+        Dim first As Long = Ui.AddStack("Mini a", "Minilang", 8)
+        Dim second As Long = Ui.AddStack("Mini b", "Minilang", 8)
         Ui.SelectStack("Minilang", first)
         Ui.Run(Sub() Ui.Main.dgvStacks.ClearSelection())
         Ui.Post(Sub() Ui.Main.ShowMiniTrainerToolStripMenuItem.PerformClick())
@@ -131,10 +131,9 @@ Public Class SettingsAndGamesTests
             asked.Add(question.Substring(0, 6))
             ' Right answers, typed in capitals; one wrong answer.
             Dim answer As String = IIf(i = 1, "wrong", question.Replace(" en ", " fo ").ToUpper).ToString
-            Ui.Run(Sub()
-                       form.txtAnswer.Text = answer
-                       form.btnCheck.PerformClick()
-                   End Sub)
+            Ui.Run(Sub() form.txtAnswer.Text = answer)
+            Ui.Post(Sub() form.btnCheck.PerformClick())
+            Ui.WaitFor(Function() CLng(Ui.Sql("SELECT SUM(TotalMisses + TotalCorrects) FROM Words WHERE StackID IN (@p0, @p1)", first, second)) = i)
             Assert.Equal(IIf(i = 1, question & " = " & question.Replace(" en ", " fo "), frmSollaNo.GeneralStrings.GetString("Correct")), Ui.Run(Function() form.lblResult.Text))
         Next
         Dim totals As String = CStr(Ui.Sql("SELECT SUM(TotalMisses) || '/' || SUM(TotalCorrects) FROM Words WHERE StackID IN (@p0, @p1) AND ShownBefore = 1", first, second))
