@@ -18,6 +18,11 @@ Public Class SettingsAndGamesTests
         Return CType(Ui.WaitForm("frmSettings"), frmSettings)
     End Function
 
+    Private Shared Function MessageOf(ByVal item As ToolStripMenuItem) As String
+        Ui.Post(Sub() item.PerformClick())
+        Return Ui.AnswerMessage()
+    End Function
+
     Private Shared Function Buttons(ByVal game As frmMatchingGame) As List(Of Button)
         Return Ui.Run(Function() game.pnlBoard.Controls.OfType(Of Button).Where(Function(b) b.Visible).ToList)
     End Function
@@ -118,8 +123,7 @@ Public Class SettingsAndGamesTests
         Dim second As Long = Ui.AddStack("Mini b", "Minilang", 8)
         Ui.SelectStack("Minilang", first)
         Ui.Run(Sub() Ui.Main.dgvStacks.ClearSelection())
-        Ui.Post(Sub() Ui.Main.ShowMiniTrainerToolStripMenuItem.PerformClick())
-        Assert.Contains(frmSollaNo.GeneralStrings.GetString("SelectStackFirst"), Ui.AnswerMessage())
+        Assert.Contains(frmSollaNo.GeneralStrings.GetString("SelectStackFirst"), MessageOf(Ui.Main.ShowMiniTrainerToolStripMenuItem))
 
         Ui.Run(Sub() Ui.Main.dgvStacks.Rows.Cast(Of DataGridViewRow).ToList.ForEach(Sub(r) r.Selected = True))
         Ui.Post(Sub() Ui.Main.ShowMiniTrainerToolStripMenuItem.PerformClick())
@@ -148,14 +152,12 @@ Public Class SettingsAndGamesTests
         Dim small As Long = Ui.AddStack("Few", "Matchese", 17)
         Dim id As Long = Ui.AddStack("Match", "Matchese", 18)
         Ui.SelectStack("Matchese", small)
-        Ui.Post(Sub() Ui.Main.PlayWordMatchToolStripMenuItem.PerformClick())
-        Assert.Contains(frmSollaNo.GeneralStrings.GetString("Need18WordsForWordMatch"), Ui.AnswerMessage())
+        Assert.Contains(frmSollaNo.GeneralStrings.GetString("Need18WordsForWordMatch"), MessageOf(Ui.Main.PlayWordMatchToolStripMenuItem))
         ' Fewer than 8 words, all mastered: the word list is read with the fallback, which throws.
         Dim done As Long = Ui.AddStack("Done", "Matchese", 5)
         Ui.Sql("UPDATE Words SET Learned = 1, Mastered = 1 WHERE StackID = @p0", done)
         Ui.SelectStack("Matchese", done)
-        Ui.Post(Sub() Ui.Main.PlayWordMatchToolStripMenuItem.PerformClick())
-        Assert.Contains(frmSollaNo.GeneralStrings.GetString("Need18WordsForWordMatch"), Ui.AnswerMessage())
+        Assert.Contains(frmSollaNo.GeneralStrings.GetString("Need18WordsForWordMatch"), MessageOf(Ui.Main.PlayWordMatchToolStripMenuItem))
 
         Ui.SelectStack("Matchese", id)
         Ui.Post(Sub() Ui.Main.PlayWordMatchToolStripMenuItem.PerformClick())
