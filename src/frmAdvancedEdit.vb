@@ -11,8 +11,10 @@ Public Class frmAdvancedEdit
     Dim Initialized As Boolean = False
 
     Private Sub frmAdvancedEdit_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Nothing to write if no table has been loaded yet.
-        If da IsNot Nothing And ds IsNot Nothing Then
+        ' Nothing to write if no table has been loaded yet, or if nothing changed (a table without
+        ' a key, such as Settings, gives no update command). The row being edited is ended first.
+        If da IsNot Nothing And ds IsNot Nothing Then Me.BindingContext(dgv.DataSource).EndCurrentEdit()
+        If da IsNot Nothing And ds IsNot Nothing AndAlso ds.HasChanges Then
             ' Update the database
             Dim obuilder As New SQLiteCommandBuilder(da)
             da.UpdateCommand = obuilder.GetUpdateCommand()
@@ -37,7 +39,8 @@ Public Class frmAdvancedEdit
 
     Private Sub UpdateDisplay()
         ' Save edits to the previous table before the adapter is replaced.
-        If da IsNot Nothing And ds IsNot Nothing Then
+        If da IsNot Nothing And ds IsNot Nothing Then Me.BindingContext(dgv.DataSource).EndCurrentEdit()
+        If da IsNot Nothing And ds IsNot Nothing AndAlso ds.HasChanges Then
             ' Update the database
             Dim obuilder As New SQLiteCommandBuilder(da)
             da.UpdateCommand = obuilder.GetUpdateCommand()

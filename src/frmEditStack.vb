@@ -395,6 +395,11 @@ Public Class frmEditStack
             ' Resize the dgv
             Me.dgv.AutoResizeColumns()
             Me.dgv.AutoResizeRows()
+            ' Mono sizes rows for the grid's own font and then draws no text in them, so rows are
+            ' made tall enough for the larger of the two word fonts.
+            For Each RowVar In dgv.Rows
+                RowVar.Height = Math.Max(RowVar.Height, Math.Max(txtEnglish.Font.Height, txtForeign.Font.Height) + 6)
+            Next
         Catch
             ' Do nothing
         End Try
