@@ -69,7 +69,6 @@ Public Class StackTests
     <Fact>
     Public Sub AddStackNeedsNameAndLanguageAndCanOpenTheEditor()
         Ui.AddStack("Old", "Frisian", 1)
-        Ui.Run(Sub() Ui.Main.doRefillLanguageList())
         Dim f As Form = Open(Ui.Main.Button3, "frmAddStack")
         Click(f, "Button1")
         Assert.Equal(Str("Insufficient Information") & ": " & Str("PleaseEnterStackNameAndLanguage"), Ui.AnswerMessage())
