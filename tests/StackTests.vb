@@ -256,9 +256,12 @@ Public Class StackTests
             Assert.Equal("Cooked", Ui.Sql("SELECT Name FROM Stacks WHERE ID = @p0", id))
             edit("Target", Ui.Sql("SELECT ID FROM Words WHERE StackID = @p0", id).ToString, "bratu")
             Ui.Run(Sub() table.SelectedIndex = 2)
+            edit("DaysBeforeStale", "1", "15")
             Click(f, "Button1")
             Ui.WaitFor(Function() Not Ui.Run(Function() f.Visible))
             Assert.Equal("bratu", Ui.Sql("SELECT Target FROM Words WHERE StackID = @p0", id))
+            Assert.Equal(15L, Ui.Sql("SELECT DaysBeforeStale FROM Settings"))
+            Ui.Sql("UPDATE Settings SET DaysBeforeStale = 14")
             Assert.Equal("Cooked", Ui.Run(Function() Ui.Main.dgvStacks.Rows(0).Cells(0).Value))
         Finally
             Ui.Run(Sub() Ui.Main.AdvancedEditingInterfaceToolStripMenuItem.Visible = False)

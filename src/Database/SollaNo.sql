@@ -12,11 +12,11 @@ CREATE TABLE LastTestedWords (WordID INTEGER, TestTime TEXT);
 CREATE TABLE Settings (DefaultStacksLanguage TEXT, ProgressInsteadOfCount INTEGER, StackListColor1 INTEGER, StackListColor2 INTEGER,
     DaysBeforeStale INTEGER, DoNotPickFromLastX INTEGER, L1Name TEXT, FontName TEXT, FontSize REAL, FontNameAnswers TEXT, FontSizeAnswers REAL,
     MatchingMode INTEGER, MatchingARGB INTEGER, MatchingQRGB INTEGER, GrammarVersion REAL, DatabaseVersion REAL,
-    TickerSpeed INTEGER, TickerBackColor TEXT(200), TickerForeColor TEXT(200));
+    TickerSpeed INTEGER, TickerBackColor TEXT(200), TickerForeColor TEXT(200), ID INTEGER PRIMARY KEY);
 
--- Colours are stored as signed ARGB integers: white, a pale blue; the matching colours as the start-up upgrade sets them.
+-- The ID key lets the advanced editor write Settings back. Colours are stored as signed ARGB integers: white, a pale blue; the matching colours as the start-up upgrade sets them.
 INSERT INTO Settings VALUES ('', 1, -1, -2359297, 14, 3, 'English', 'Microsoft Sans Serif', 12, 'Microsoft Sans Serif', 12,
-    0, -4128769, -61, 5.21, 5.23, 2, '-1', '-16777216');
+    0, -4128769, -61, 5.21, 5.23, 2, '-1', '-16777216', 1);
 
 CREATE TABLE Grammar (Language TEXT, L1 TEXT, L2 TEXT, Right INTEGER DEFAULT 0, Wrong INTEGER DEFAULT 0);
 
