@@ -82,7 +82,7 @@ Public Class frmReader
             Client.Encoding = System.Text.Encoding.UTF8
             ' Any network failure, or any response the parsing below cannot handle, throws and
             ' ends in the Catch block.
-            Dim Feed As String = Client.DownloadString("http://ajax.googleapis.com/ajax/services/language/translate?v=1.0&q=" + System.Web.HttpUtility.UrlEncode(TextToTranslate) + "&langpair=" + TipLanguage + "|" + TextLanguage)
+            Dim Feed As String = Client.DownloadString(My.Settings.TranslationAddress + "?v=1.0&q=" + System.Web.HttpUtility.UrlEncode(TextToTranslate) + "&langpair=" + TipLanguage + "|" + TextLanguage)
 
             ' 17 skips the key "translatedText" (14 characters) plus the three characters ":" that
             ' follow it, so the substring starts at the value.
@@ -101,7 +101,7 @@ Public Class frmReader
 
             Else
                 ReaderTip.Label1.Text = Translation.Trim
-                ReaderTip.OriginalLang = TextToTranslate
+                ReaderTip.OriginalLang = TextToTranslate.Trim
                 ReaderTip.Location = New Point(Cursor.Position.X + 20, Cursor.Position.Y + 20)
                 ReaderTip.TopMost = True
                 ReaderTip.btnAdd.Enabled = True
@@ -122,7 +122,6 @@ Public Class frmReader
             ReaderTip.btnAdd.Enabled = False
             ReaderTip.Location = New Point(Cursor.Position.X + 20, Cursor.Position.Y + 20)
             ReaderTip.TopMost = True
-            ReaderTip.btnAdd.Enabled = True
             ReaderTip.SollaNo = Owner
             If Not ReaderTip.Visible Then
                 ReaderTip.Show(Me)

@@ -140,7 +140,7 @@ Partial Public Class frmSollaNo
     End Sub
 
     Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
-        System.Diagnostics.Process.Start("http://www.vocabtrainer.example")
+        OpenAddress("http://www.vocabtrainer.example")
     End Sub
 
     Private Sub SettingsAndPreferencesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsAndPreferencesToolStripMenuItem.Click

@@ -458,7 +458,7 @@ Partial Public Class frmSollaNo
     End Sub
 
     Private Sub HowToUseVocabularyTrainerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HowToUseVocabularyTrainerToolStripMenuItem.Click
-        System.Diagnostics.Process.Start("http://www.vocabtrainer.example/docs.html")
+        OpenAddress("http://www.vocabtrainer.example/docs.html")
     End Sub
 
     Private Sub FrenchGrammarDrillsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FrenchGrammarDrillsToolStripMenuItem.Click
@@ -490,7 +490,19 @@ Partial Public Class frmSollaNo
     End Sub
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
-        System.Diagnostics.Process.Start("https://secure.vocabtrainer.example/donate/donate.php")
+        OpenAddress("https://secure.vocabtrainer.example/donate/donate.php")
+    End Sub
+
+    ''' <summary>
+    ''' Hands an address to the browser. Mono on Linux finds no browser for a bare address, so on
+    ''' X11 it goes to xdg-open.
+    ''' </summary>
+    Private Sub OpenAddress(ByVal Address As String)
+        If OS = OSType.X11 Then
+            System.Diagnostics.Process.Start("xdg-open", """" & Address & """")
+        Else
+            System.Diagnostics.Process.Start(Address)
+        End If
     End Sub
 
     Private Sub ReadingPracticeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadingPracticeToolStripMenuItem.Click
