@@ -252,8 +252,9 @@ Public Class TickerReaderLinksTests
                                       Sub() Raise(Ui.Main.LinkLabel3, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Ui.Main.LinkLabel3.Links(0))),
                                       Sub() Raise(Ui.Main.PictureBox1, "OnClick", EventArgs.Empty)}
             For i As Integer = 0 To 2
+                Dim n As Integer = i + 1
                 Ui.Run(clicks(i))
-                Ui.WaitFor(Function() File.Exists(log) AndAlso File.ReadAllLines(log).Length = i + 1)
+                Ui.WaitFor(Function() File.Exists(log) AndAlso File.ReadAllLines(log).Length = n)
             Next
             Assert.Equal({"http://www.vocabtrainer.example/docs.html", "http://www.vocabtrainer.example", "https://secure.vocabtrainer.example/donate/donate.php"}, File.ReadAllLines(log))
         Finally
