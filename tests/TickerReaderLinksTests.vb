@@ -63,7 +63,7 @@ Public Class TickerReaderLinksTests
         t = CType(OpenFromMenu(Ui.Main.ShowTickerToolStripMenuItem, "frmTicker"), frmTicker)
         Ui.WaitFor(Function() Ui.Run(Function() t.sm1.ScrollSpeed = 7 And t.sm1.ForeColor.ToArgb = Color.Yellow.ToArgb))
         Ui.Run(Sub() t.CloseTickerToolStripMenuItem.PerformClick())
-        Ui.Sql("UPDATE Settings SET TickerSpeed = 2, TickerBackColor = 'White', TickerForeColor = 'Black'")
+        Ui.Sql("UPDATE Settings SET TickerSpeed = 2, TickerBackColor = '-1', TickerForeColor = '-16777216'")
     End Sub
 
     <Fact>
