@@ -19,6 +19,8 @@ Public Module Ui
             Directory.CreateDirectory(Home)
             Environment.SetEnvironmentVariable("HOME", Home)
             Dim ready As New ManualResetEvent(False)
+            ' An error in a handler is written to the log instead of opening Mono's error dialog.
+            AddHandler Application.ThreadException, Sub(sender, e) Console.WriteLine("UI thread error: " & e.Exception.ToString)
             Dim t As New Thread(Sub()
                                     Main = Global.SollaNo.My.MyProject.Forms.frmSollaNo
                                     Main.Show()
@@ -34,16 +36,32 @@ Public Module Ui
         End SyncLock
     End Sub
 
+    ''' <summary>Runs on the UI thread; a UI thread that does not answer in a minute fails the test.</summary>
     Public Function Run(Of T)(ByVal f As Func(Of T)) As T
-        Return CType(Main.Invoke(f), T)
+        If Not Main.InvokeRequired Then Return f()
+        Dim r As IAsyncResult = Main.BeginInvoke(f)
+        If Not r.AsyncWaitHandle.WaitOne(60000) Then Throw New TimeoutException("The UI thread did not answer")
+        Return CType(Main.EndInvoke(r), T)
     End Function
 
     Public Sub Run(ByVal a As Action)
-        Main.Invoke(a)
+        Run(Function()
+                a()
+                Return True
+            End Function)
     End Sub
 
-    ''' <summary>Starts an action that opens a modal window and returns at once.</summary>
+    ''' <summary>
+    ''' Starts an action that opens a modal window and returns at once. With only the main window
+    ''' shown, it first waits for the main window to be active as after a user's click there
+    ''' (Mono's ShowDialog takes the active window as the dialog's owner).
+    ''' </summary>
     Public Sub Post(ByVal a As Action)
+        Dim until As Date = Now.AddSeconds(10)
+        While Now < until AndAlso Run(Function() Main.Visible AndAlso Form.ActiveForm IsNot Main AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) f IsNot Main AndAlso f.Visible))
+            Run(Sub() Main.Activate())
+            Thread.Sleep(100)
+        End While
         Main.BeginInvoke(a)
     End Sub
 
