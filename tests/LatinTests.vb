@@ -7,11 +7,6 @@ Public Class LatinTests
         Ui.Start()
     End Sub
 
-    Private Shared Function Open(ByVal item As Func(Of ToolStripMenuItem), ByVal form As String) As Form
-        Ui.Post(Sub() item().PerformClick())
-        Return Ui.WaitForm(form)
-    End Function
-
     ''' <summary>Types a form into a box and returns its colour and the name of the box that has the focus then.</summary>
     Private Shared Function Type(ByVal f As Form, ByVal box As String, ByVal text As String) As String
         Return Ui.Run(Function()
@@ -35,7 +30,7 @@ Public Class LatinTests
 
     <Fact>
     Public Sub DeclensionDrillChecksANounsFormsInDrillOrder()
-        Dim f As Form = Open(Function() Ui.Main.ThirdDeclensionToolStripMenuItem, "frmLatinDeclensions")
+        Dim f As Form = Ui.Open(Ui.Main.ThirdDeclensionToolStripMenuItem, "frmLatinDeclensions")
         Assert.Equal("Latin Third Declension", Ui.Run(Function() f.Text))
         Assert.Equal({"corpus (body)", "rēx (king)"}, Ui.Run(Function() CType(f.Controls("lstVerbs"), ListBox).Items.Cast(Of String).ToArray))
         Ui.Run(Sub() CType(f.Controls("lstVerbs"), ListBox).SelectedIndex = 1)
@@ -49,7 +44,7 @@ Public Class LatinTests
 
     <Fact>
     Public Sub PronounDrillPassesOverFormsThatDoNotExist()
-        Dim f As Form = Open(Function() Ui.Main.IrregularDeclensionsToolStripMenuItem, "frmLatinDeclensionsIrr")
+        Dim f As Form = Ui.Open(Ui.Main.IrregularDeclensionsToolStripMenuItem, "frmLatinDeclensionsIrr")
         Assert.Equal("green illīus > DatSingM", Type(f, "GenSingM", "illius"))
         Ui.Run(Sub() CType(f.Controls("Frame1").Controls("rdREFLEXIVE"), RadioButton).Checked = True)
         ' The reflexive has no nominative: its empty boxes are passed over.
@@ -65,7 +60,7 @@ Public Class LatinTests
 
     <Fact>
     Public Sub IndicativeDrillListsTheVerbsOfItsConjugation()
-        Dim f As Form = Open(Function() Ui.Main.IndicativeToolStripMenuItem3, "frmLatinVerbsIndic")
+        Dim f As Form = Ui.Open(Ui.Main.IndicativeToolStripMenuItem3, "frmLatinVerbsIndic")
         Assert.Equal("Latin Indicative (Fourth)", Ui.Run(Function() f.Text))
         Assert.Equal({"audīre (to hear)", "mūnīre (to fortify)"}, Ui.Run(Function() CType(f.Controls("lstVerbs"), ListBox).Items.Cast(Of String).ToArray))
         Ui.Run(Sub() CType(f.Controls("lstVerbs"), ListBox).SelectedIndex = 1)
@@ -80,7 +75,7 @@ Public Class LatinTests
 
     <Fact>
     Public Sub IrregularIndicativeDrillSwitchesVerbs()
-        Dim f As Form = Open(Function() Ui.Main.IndicativeToolStripMenuItem4, "frmLatinIrregularVerbsIndic")
+        Dim f As Form = Ui.Open(Ui.Main.IndicativeToolStripMenuItem4, "frmLatinIrregularVerbsIndic")
         Assert.Equal("green sum > _2ndSingPres", Type(f, "_1stSingPres", "sum"))
         ' Esse has no passive: its boxes stay empty and are passed over up to the last, then Show Answers.
         Assert.Equal("green  > btnShowAnswers", Type(f, "_1stSingPresz", ""))
@@ -94,7 +89,7 @@ Public Class LatinTests
     End Sub
     <Fact>
     Public Sub SubjunctiveDrillLaysOutItsTablesColumns()
-        Dim f As Form = Open(Function() Ui.Main.SubjunctiveToolStripMenuItem2, "frmLatinVerbsSubj")
+        Dim f As Form = Ui.Open(Ui.Main.SubjunctiveToolStripMenuItem2, "frmLatinVerbsSubj")
         Assert.Equal("Latin Subjunctive (Third)", Ui.Run(Function() f.Text))
         Ui.Run(Sub() CType(f.Controls("lstVerbs"), ListBox).SelectedIndex = 1)
         Assert.Equal("green regam > _2ndSingPresentActive", Type(f, "_1stSingPresentActive", "regam"))
@@ -107,7 +102,7 @@ Public Class LatinTests
 
     <Fact>
     Public Sub OtherFormsDrillPassesOverMissingForms()
-        Dim f As Form = Open(Function() Ui.Main.OtherFormsToolStripMenuItem, "frmLatinVerbsMisc")
+        Dim f As Form = Ui.Open(Ui.Main.OtherFormsToolStripMenuItem, "frmLatinVerbsMisc")
         Assert.Equal({"amāre (to love)", "laudāre (to praise)"}, Ui.Run(Function() CType(f.Controls("lstVerbs"), ListBox).Items.Cast(Of String).ToArray))
         Ui.Run(Sub() CType(f.Controls("lstVerbs"), ListBox).SelectedIndex = 1)
         ' No present passive or perfect active participle: their empty boxes are passed over.
@@ -120,12 +115,12 @@ Public Class LatinTests
 
     <Fact>
     Public Sub IrregularSubjunctiveAndOtherFormsDrillTheFourVerbs()
-        Dim f As Form = Open(Function() Ui.Main.SubjunctiveToolStripMenuItem4, "frmLatinIrregularVerbsSubj")
+        Dim f As Form = Ui.Open(Ui.Main.SubjunctiveToolStripMenuItem4, "frmLatinIrregularVerbsSubj")
         Assert.Equal("green sim > _2ndSingPresentActive", Type(f, "_1stSingPresentActive", "sim"))
         Ui.Run(Sub() CType(f.Controls("Frame1").Controls("rdVELLE"), RadioButton).Checked = True)
         Assert.Equal("green vellēmus > _2ndPlurImperfectActive", Type(f, "_1stPlurImperfectActive", "vellemus"))
         Assert.Equal({"velim", "velīs", "velit"}, ShowAndClose(f).Take(3))
-        f = Open(Function() Ui.Main.OtherFormsToolStripMenuItem4, "frmLatinIrregularVerbsMisc")
+        f = Ui.Open(Ui.Main.OtherFormsToolStripMenuItem4, "frmLatinIrregularVerbsMisc")
         Ui.Run(Sub() CType(f.Controls("Frame1").Controls("rdFERRE"), RadioButton).Checked = True)
         Assert.Equal("green fer > PresentImperative2ndSingPassive", Type(f, "PresentImperative2ndSingActive", "fer"))
         Assert.Equal({"ferre", "ferrī", "tulisse", "lātus esse", "lātūrus esse", "lātum īrī"}, ShowAndClose(f).Take(6))

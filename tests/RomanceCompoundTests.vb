@@ -16,10 +16,7 @@ Public Class RomanceCompoundTests
     ''' verb, shows the answers, checks one of them and closes the drill.
     ''' </summary>
     Private Shared Function Drill(ByVal item As ToolStripMenuItem, ByVal formName As String, ByVal title As String, ByVal boxName As String, ByVal typed As String, ByVal stored As String, ByVal nextBox As String, ByVal verb2 As String, ByVal box2 As String, ByVal answer2 As String) As Form
-        ' Mono's ShowDialog takes the active window as owner: wait until that is the main window.
-        Ui.WaitFor(Function() Ui.Run(Function() Form.ActiveForm Is Ui.Main))
-        Ui.Post(Sub() item.PerformClick())
-        Dim f As Form = Ui.WaitForm(formName)
+        Dim f As Form = Ui.Open(item, formName)
         Ui.Run(Sub()
                    Assert.Equal(title, f.Text)
                    Dim tb As Control = Box(f, boxName)

@@ -13,11 +13,6 @@ Public Class RomanceDrillTests
         Return CType(GetType(frmSollaNo).GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(Ui.Main), ToolStripMenuItem)
     End Function
 
-    Private Shared Function Open(ByVal menu As String, ByVal form As String) As Form
-        Ui.Post(Sub() MenuItem(menu).PerformClick())
-        Return Ui.WaitForm(form)
-    End Function
-
     Private Shared Function Box(ByVal f As Form, ByVal name As String) As TextBox
         Return CType(f.Controls(name), TextBox)
     End Function
@@ -55,7 +50,7 @@ Public Class RomanceDrillTests
     <InlineData("SimpleTensesToolStripMenuItem5", "frmSpanishRegularVerbsSimple", "comer (to eat)", "ImperfectIndicativeNOSOTROS", "comiamos", "comido")>
     <InlineData("SimpleTensesToolStripMenuItem6", "frmSpanishRegularVerbsSimple", "vivir (to live)", "ImperativeVosotros", "vivid", "vivido")>
     Public Sub VerbDrillChecksTypedFormsAndShowsAnswers(ByVal menu As String, ByVal form As String, ByVal verb As String, ByVal boxName As String, ByVal typed As String, ByVal participle As String)
-        Dim f As Form = Open(menu, form)
+        Dim f As Form = Ui.Open(MenuItem(menu), form)
         Try
             ' Choosing the verb: a list entry or a radio button.
             Ui.Run(Sub()
@@ -90,7 +85,7 @@ Public Class RomanceDrillTests
     <InlineData("SpanishGrammarDrillsToolStripMenuItem", "Spanish")>
     Public Sub FormDrillScoresRightAndWrongChoices(ByVal menu As String, ByVal language As String)
         Dim oldLanguage As String = Ui.Run(Function() Ui.Main.cmbLang.Text)
-        Dim f As Form = Open(menu, "frmFormDrill")
+        Dim f As Form = Ui.Open(MenuItem(menu), "frmFormDrill")
         Try
             Dim question As Label = CType(f.Controls("lblQuestion"), Label)
             Dim choices As List(Of RadioButton) = Ui.Run(Function() f.Controls("GroupBox2").Controls.OfType(Of RadioButton).ToList)
@@ -122,7 +117,7 @@ Public Class RomanceDrillTests
 
     <Fact>
     Public Sub MissingFormsAreSkippedAndMatchingIgnoresCaseAndAccents()
-        Dim f As Form = Open("SimpleTensesToolStripMenuItem2", "frmFrenchIrregularVerbsSimple")
+        Dim f As Form = Ui.Open(MenuItem("SimpleTensesToolStripMenuItem2"), "frmFrenchIrregularVerbsSimple")
         Try
             ' Pouvoir has no imperative: entering its first box passes over all three to the participle.
             Ui.Run(Sub() CType(f.Controls.Find("rdPouvoir", True)(0), RadioButton).Checked = True)

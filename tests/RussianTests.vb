@@ -7,14 +7,6 @@ Public Class RussianTests
         Ui.Start()
     End Sub
 
-    ''' <summary>Opens a drill as a user does, from the main window once it is active again (Mono's
-    ''' ShowDialog makes the active window the owner).</summary>
-    Private Shared Function Open(ByVal item As Func(Of ToolStripMenuItem), ByVal formName As String) As Form
-        Ui.WaitFor(Function() Ui.Run(Function() Form.ActiveForm Is Ui.Main), 10, "Main window active")
-        Ui.Post(Sub() item().PerformClick())
-        Return Ui.WaitForm(formName)
-    End Function
-
     Private Shared Function Find(Of T As Control)(ByVal f As Form, ByVal name As String) As T
         Return Ui.Run(Function() CType(f.Controls.Find(name, True)(0), T))
     End Function
@@ -37,7 +29,7 @@ Public Class RussianTests
         Ui.Run(Sub() f.Location = where)
         Ui.WaitFor(Function() Ui.Run(Function() f.Location = where))
         Ui.Run(Sub() f.Close())
-        Dim again As Form = Open(item, f.GetType.Name)
+        Dim again As Form = Ui.Open(item(), f.GetType.Name)
         Ui.WaitFor(Function() Ui.Run(Function() again.Location = where), 5, "Position kept")
         Ui.Run(Sub() again.Close())
     End Sub
@@ -45,7 +37,7 @@ Public Class RussianTests
     <Fact>
     Public Sub PronounsShowEachWordTheirCasesAndKeepTheirPlace()
         Dim item As Func(Of ToolStripMenuItem) = Function() Ui.Main.PronounsQuestionsToolStripMenuItem
-        Dim f As Form = Open(item, "frmRussianGrammarProQue")
+        Dim f As Form = Ui.Open(item(), "frmRussianGrammarProQue")
         Dim prompt As TextBox = Find(Of TextBox)(f, "_txtFields_3")
         Assert.Equal("я", Text(prompt))
         For Each n As String In {"Option11", "Option12", "Option13", "Option14", "Option15", "Option16", "Option8", "Option9", "Option13"}
@@ -73,7 +65,7 @@ Public Class RussianTests
     ''' window keeps its place. Forms are given as "column=text".
     ''' </summary>
     Private Shared Sub Drill(ByVal item As Func(Of ToolStripMenuItem), ByVal formName As String, ByVal index As Integer, ByVal prompt As String, ByVal right As String, ByVal wrong As String, ByVal shown As String)
-        Dim f As Form = Open(item, formName)
+        Dim f As Form = Ui.Open(item(), formName)
         Dim list As ListBox = Find(Of ListBox)(f, "lstItems")
         Ui.Run(Sub() list.SelectedIndex = index)
         Assert.Equal(prompt, Text(Find(Of Label)(f, "lblPrompt")))

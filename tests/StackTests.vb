@@ -14,11 +14,6 @@ Public Class StackTests
     End Function
 
     ''' <summary>Clicks a menu item or button of the main window and waits for the form it opens.</summary>
-    Private Shared Function Open(ByVal item As Object, ByVal formName As String) As Form
-        Ui.Post(Sub() item.PerformClick())
-        Return Ui.WaitForm(formName)
-    End Function
-
     Private Shared Function Ctl(ByVal f As Form, ByVal name As String) As Control
         Return Ui.Run(Function() f.Controls.Find(name, True)(0))
     End Function
@@ -69,7 +64,7 @@ Public Class StackTests
     <Fact>
     Public Sub AddStackNeedsNameAndLanguageAndCanOpenTheEditor()
         Ui.AddStack("Old", "Frisian", 1)
-        Dim f As Form = Open(Ui.Main.Button3, "frmAddStack")
+        Dim f As Form = Ui.Open(Ui.Main.Button3, "frmAddStack")
         Click(f, "Button1")
         Assert.Equal(Str("Insufficient Information") & ": " & Str("PleaseEnterStackNameAndLanguage"), Ui.AnswerMessage())
         SetText(f, "txtStackName", "Farm")
@@ -83,7 +78,7 @@ Public Class StackTests
         Assert.Equal("animals", Ui.Sql("SELECT Comments FROM Stacks WHERE Name = 'Farm'"))
 
         ' A new language through the menu, straight on into the word editor.
-        f = Open(Ui.Main.AddNewStackToolStripMenuItem, "frmAddStack")
+        f = Ui.Open(Ui.Main.AddNewStackToolStripMenuItem, "frmAddStack")
         SetText(f, "txtStackName", "Numbers")
         SetText(f, "cmbLang", "Ladin")
         Click(f, "Button1")
@@ -100,7 +95,7 @@ Public Class StackTests
     Public Sub EditStackAddsChangesAndDeletesWordsAndRenames()
         Dim id As Long = Ui.AddStack("Edit me", "Romansh", 2)
         Ui.SelectStack("Romansh", id)
-        Dim f As Form = Open(Ui.Main.EditSelectedStackToolStripMenuItem, "frmEditStack")
+        Dim f As Form = Ui.Open(Ui.Main.EditSelectedStackToolStripMenuItem, "frmEditStack")
         Dim dgv As DataGridView = CType(Ctl(f, "dgv"), DataGridView)
         Assert.Equal(2, Ui.Run(Function() dgv.Rows.Count))
         SetText(f, "txtEnglish", "house")
@@ -165,7 +160,7 @@ Public Class StackTests
         Using s As Stream = GetType(frmImport).Assembly.GetManifestResourceStream("SollaNo.ImportExample.txt"), w As FileStream = File.Create(example)
             s.CopyTo(w)
         End Using
-        Dim f As Form = Open(Ui.Main.ImportDataToolStripMenuItem, "frmImport")
+        Dim f As Form = Ui.Open(Ui.Main.ImportDataToolStripMenuItem, "frmImport")
         Assert.Equal(12, Ui.Run(Function() CType(Ctl(f, "txtDelim"), ComboBox).Items.Cast(Of String).Distinct.Count))
         Assert.Contains("(tab)", Ui.Run(Function() CType(Ctl(f, "txtDelim"), ComboBox).Items.Cast(Of String).ToList))
         ' No English column: the message, and nothing is added.
@@ -216,7 +211,7 @@ Public Class StackTests
         Ui.Post(Sub() Ui.Main.MergeStacksToolStripMenuItem.PerformClick())
         Assert.Equal(Str("InsufficientInformation") & ": " & Str("SelectStackFirst"), Ui.AnswerMessage())
         SelectStacks("Occitan", m1, m2)
-        Dim box As Form = Open(Ui.Main.MergeStacksToolStripMenuItem, "frmInputBoxReplacement")
+        Dim box As Form = Ui.Open(Ui.Main.MergeStacksToolStripMenuItem, "frmInputBoxReplacement")
         Ui.Run(Sub() box.Controls.OfType(Of TextBox).First.Text = "Both")
         Ui.Post(Sub() CType(box.AcceptButton, Button).PerformClick())
         Assert.Contains("delete the stacks that were merged", Ui.AnswerMessage("Yes"))
@@ -237,7 +232,7 @@ Public Class StackTests
         Ui.SelectStack("Gaulish", id)
         Ui.Run(Sub() Ui.Main.AdvancedEditingInterfaceToolStripMenuItem.Visible = True)
         Try
-            Dim f As Form = Open(Ui.Main.AdvancedEditingInterfaceToolStripMenuItem, "frmAdvancedEdit")
+            Dim f As Form = Ui.Open(Ui.Main.AdvancedEditingInterfaceToolStripMenuItem, "frmAdvancedEdit")
             Dim table As ComboBox = CType(Ctl(f, "ComboBox1"), ComboBox)
             Dim dgv As DataGridView = CType(Ctl(f, "dgv"), DataGridView)
             Assert.Equal({"Stacks", "Words", "Settings"}, Ui.Run(Function() table.Items.Cast(Of String).ToArray))

@@ -25,11 +25,6 @@ Public Class TickerReaderLinksTests
         Return Path.Combine(d, "stubs")
     End Function
 
-    Private Shared Function OpenFromMenu(ByVal item As ToolStripMenuItem, ByVal form As String) As Form
-        Ui.Post(Sub() item.PerformClick())
-        Return Ui.WaitForm(form)
-    End Function
-
     ' ---- Ticker ----
 
     Private Shared Function TickerPairs(ByVal t As frmTicker) As String
@@ -39,7 +34,7 @@ Public Class TickerReaderLinksTests
     <Fact>
     Public Sub TickerScrollsTheStacksKeepsItsPreferencesAndBringsBackTheMainWindow()
         Ui.SelectStack("Ticklish", Ui.AddStack("Tick", "Ticklish", 3))
-        Dim t As frmTicker = CType(OpenFromMenu(Ui.Main.ShowTickerToolStripMenuItem, "frmTicker"), frmTicker)
+        Dim t As frmTicker = CType(Ui.Open(Ui.Main.ShowTickerToolStripMenuItem, "frmTicker"), frmTicker)
         Assert.False(Ui.Run(Function() Ui.Main.Visible))
         Ui.WaitFor(Function() TickerPairs(t).Contains("Tick en 3 - Tick fo 3"))
 
@@ -60,7 +55,7 @@ Public Class TickerReaderLinksTests
         Ui.Run(Sub() t.CloseTickerToolStripMenuItem.PerformClick())
         Assert.True(Ui.Run(Function() Ui.Main.Visible))
 
-        t = CType(OpenFromMenu(Ui.Main.ShowTickerToolStripMenuItem, "frmTicker"), frmTicker)
+        t = CType(Ui.Open(Ui.Main.ShowTickerToolStripMenuItem, "frmTicker"), frmTicker)
         Ui.WaitFor(Function() Ui.Run(Function() t.sm1.ScrollSpeed = 7 And t.sm1.ForeColor.ToArgb = Color.Yellow.ToArgb))
         Ui.Run(Sub() t.CloseTickerToolStripMenuItem.PerformClick())
         Ui.Sql("UPDATE Settings SET TickerSpeed = 2, TickerBackColor = '-1', TickerForeColor = '-16777216'")
@@ -79,7 +74,7 @@ Public Class TickerReaderLinksTests
     Public Sub TickerRefillsWithTheStacksWordsAsTheyAreNowWhenAllHaveScrolledBy()
         Dim id As Long = Ui.AddStack("Refill", "Ticklish", 2)
         Ui.SelectStack("Ticklish", id)
-        Dim t As frmTicker = CType(OpenFromMenu(Ui.Main.ShowTickerToolStripMenuItem, "frmTicker"), frmTicker)
+        Dim t As frmTicker = CType(Ui.Open(Ui.Main.ShowTickerToolStripMenuItem, "frmTicker"), frmTicker)
         Try
             Ui.WaitFor(Function() TickerPairs(t).Contains("Refill en 2"))
             Ui.Sql("INSERT INTO Words (StackID, English, Target) VALUES (@p0, 'Refill en 3', 'Refill fo 3')", id)
@@ -99,7 +94,7 @@ Public Class TickerReaderLinksTests
     <Fact>
     Public Sub WordFallDropsWordsScoresHitsAndChargesMisses()
         Ui.SelectStack("Ticklish", Ui.AddStack("Fall", "Ticklish", 12))
-        Dim w As frmWordfall = CType(OpenFromMenu(Ui.Main.PlayWordFallToolStripMenuItem, "frmWordfall"), frmWordfall)
+        Dim w As frmWordfall = CType(Ui.Open(Ui.Main.PlayWordFallToolStripMenuItem, "frmWordfall"), frmWordfall)
         Try
             Assert.False(Ui.Run(Function() Ui.Main.Visible))
             Dim running As ArrayList = CType(Field(w, "Running"), ArrayList)
@@ -154,7 +149,7 @@ Public Class TickerReaderLinksTests
 
     Private Shared Function OpenReader(ByVal text As String) As frmReader
         Ui.SelectStack("French", Ui.AddStack("Lecture", "French", 0))
-        Dim r As frmReader = CType(OpenFromMenu(Ui.Main.ReadingPracticeToolStripMenuItem, "frmReader"), frmReader)
+        Dim r As frmReader = CType(Ui.Open(Ui.Main.ReadingPracticeToolStripMenuItem, "frmReader"), frmReader)
         Dim file As String = Path.Combine(Ui.Home, "lecture.txt")
         IO.File.WriteAllText(file, text)
         Ui.Post(Sub() r.btnOpen.PerformClick())

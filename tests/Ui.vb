@@ -65,6 +65,12 @@ Public Module Ui
         Main.BeginInvoke(a)
     End Sub
 
+    ''' <summary>Clicks a menu item or button of the main window and returns the form it opens.</summary>
+    Public Function Open(ByVal item As Object, ByVal formName As String) As Form
+        Post(Sub() item.PerformClick())
+        Return WaitForm(formName)
+    End Function
+
     Public Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20, Optional ByVal what As String = "Condition")
         Dim until As Date = Now.AddSeconds(seconds)
         While Not condition()
