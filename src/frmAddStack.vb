@@ -88,14 +88,15 @@ Public Class frmAddStack
             MsgBox(frmSollaNo.GeneralStrings.GetString("NewStackAdded"), MsgBoxStyle.Information, frmSollaNo.GeneralStrings.GetString("AddedSuccessfully"))
         Else
             ' The editor is owned by the main form rather than this dialog, because this dialog
-            ' closes as soon as ShowDialog returns.
+            ' closes as soon as ShowDialog returns. Mono's ShowDialog() makes the active window the
+            ' owner, which may still be this hidden dialog, so the owner is passed to it.
             Me.Hide()
             Dim s As New frmEditStack(StackID)
             s.Owner = Me.Owner
 
             clsGlobals.AddGenericFormHandlers(s)
 
-            s.ShowDialog()
+            s.ShowDialog(Me.Owner)
         End If
 
         Me.Close()

@@ -125,6 +125,7 @@ Public Class SettingsAndGamesTests
         Ui.Run(Sub() Ui.Main.dgvStacks.ClearSelection())
         Assert.Contains(frmSollaNo.GeneralStrings.GetString("SelectStackFirst"), MessageOf(Ui.Main.ShowMiniTrainerToolStripMenuItem))
 
+        Ui.Settle()
         Ui.Run(Sub() Ui.Main.dgvStacks.Rows.Cast(Of DataGridViewRow).ToList.ForEach(Sub(r) r.Selected = True))
         Ui.Post(Sub() Ui.Main.ShowMiniTrainerToolStripMenuItem.PerformClick())
         Dim form As frmMiniTrainer = CType(Ui.WaitForm("frmMiniTrainer"), frmMiniTrainer)

@@ -108,9 +108,11 @@ Public Class StudyTests
     <Fact>
     Public Sub AStackOfFewerThan8WordsOrTwoStacksGetTheMessage()
         Dim small As Long = Ui.AddStack("Tagalog S", "Tagalog", 7)
+        Ui.AddStack("Tagalog T", "Tagalog", 8)
         Ui.SelectStack("Tagalog", small)
         Ui.Post(Sub() Ui.Main.Button1.PerformClick())
         Assert.StartsWith(S("NotEnoughWords") & ": " & S("TheStack") & " 'Tagalog S' " & S("LessThan8CannotStudy"), Ui.AnswerMessage())
+        Ui.Settle()
         Ui.Run(Sub() Ui.Main.dgvStacks.SelectAll())
         Ui.Post(Sub() Ui.Main.StudySelectedStackToolStripMenuItem.PerformClick())
         Assert.Equal(S("TooManyStacks") & ": " & S("ChooseOnlyOneStack"), Ui.AnswerMessage())

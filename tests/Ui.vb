@@ -11,6 +11,7 @@ Public Module Ui
     Public Main As frmSollaNo
     Public Home As String
     Private ReadOnly Started As New Object
+    Private ReadOnly FormClosing As FieldInfo = GetType(Form).GetField("closing", BindingFlags.NonPublic Or BindingFlags.Instance)
 
     Public Sub Start()
         SyncLock Started
@@ -36,12 +37,31 @@ Public Module Ui
         End SyncLock
     End Sub
 
-    ''' <summary>Runs on the UI thread; a UI thread that does not answer in a minute fails the test.</summary>
+    ''' <summary>
+    ''' Runs on the UI thread once no dialog is closing (for up to 10 seconds), as a user acts only
+    ''' after a dialog is gone and the code after its ShowDialog has run; a UI thread that does not
+    ''' answer in a minute fails the test.
+    ''' </summary>
     Public Function Run(Of T)(ByVal f As Func(Of T)) As T
         If Not Main.InvokeRequired Then Return f()
-        Dim r As IAsyncResult = Main.BeginInvoke(f)
-        If Not r.AsyncWaitHandle.WaitOne(60000) Then Throw New TimeoutException("The UI thread did not answer")
-        Return CType(Main.EndInvoke(r), T)
+        Dim closingWait As Date = Now.AddSeconds(10)
+        Do
+            Dim ran As Boolean = False
+            Dim r As IAsyncResult = Main.BeginInvoke(New Func(Of Object)(Function()
+                                                                             If Now < closingWait AndAlso ClosingDialog() IsNot Nothing Then Return Nothing
+                                                                             ran = True
+                                                                             Return f()
+                                                                         End Function))
+            If Not r.AsyncWaitHandle.WaitOne(60000) Then Throw New TimeoutException("The UI thread did not answer")
+            Dim result As Object = Main.EndInvoke(r)
+            If ran Then Return CType(result, T)
+            Thread.Sleep(20)
+        Loop
+    End Function
+
+    ''' <summary>A modal window whose Close has begun while its loop still runs (Mono's own flag).</summary>
+    Private Function ClosingDialog() As Form
+        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso CBool(FormClosing.GetValue(f)))
     End Function
 
     Public Sub Run(ByVal a As Action)
@@ -52,17 +72,52 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Starts an action that opens a modal window and returns at once. With only the main window
-    ''' shown, it first waits for the main window to be active as after a user's click there
-    ''' (Mono's ShowDialog takes the active window as the dialog's owner).
+    ''' On the UI thread, what a user's click still waits for, or Nothing: a closing dialog to be
+    ''' gone (for up to 10 seconds from since), and the newest dialog (or the main window) to be enabled again (a hidden dialog's loop
+    ''' may still run) and active (Mono's ShowDialog takes the active window as the dialog's owner).
+    ''' </summary>
+    Private Function Blocker(ByVal since As Date) As String
+        Dim shown As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).ToList
+        Dim closing As Form = If(Now < since.AddSeconds(10), ClosingDialog(), Nothing)
+        Dim top As Form = If(shown.LastOrDefault(Function(f) f.Modal), shown.FirstOrDefault(Function(f) f Is Main))
+        If closing IsNot Nothing Then Return closing.Name & " to close"
+        If top Is Nothing Then Return Nothing
+        If Not top.Enabled Then Return top.Name & " to be enabled again"
+        If Form.ActiveForm Is top Then Return Nothing
+        top.Activate()
+        Return top.Name & " to be active"
+    End Function
+
+    ''' <summary>Waits until a user could click, before a test changes the main window's selection.</summary>
+    Public Sub Settle()
+        Dim since As Date = Now
+        WaitFor(Function() Run(Function() Blocker(since) Is Nothing), what:="A window ready for a click")
+    End Sub
+
+    ''' <summary>
+    ''' Starts an action that opens a modal window and returns at once, once a user could click. It
+    ''' checks and starts in one turn of the UI thread, as focus may move between two turns.
     ''' </summary>
     Public Sub Post(ByVal a As Action)
-        Dim until As Date = Now.AddSeconds(10)
-        While Now < until AndAlso Run(Function() Main.Visible AndAlso Form.ActiveForm IsNot Main AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(f) f IsNot Main AndAlso f.Visible))
-            Run(Sub() Main.Activate())
+        Dim since As Date = Now
+        Dim waiting As String = Nothing
+        Do
+            Dim decided As New ManualResetEvent(False)
+            Main.BeginInvoke(Sub()
+                                 waiting = Blocker(since)
+                                 decided.Set()
+                                 If waiting IsNot Nothing Then Return
+                                 Try
+                                     a()
+                                 Catch ex As Exception
+                                     Console.WriteLine("UI thread error: " & ex.ToString)
+                                 End Try
+                             End Sub)
+            decided.WaitOne()
+            If waiting Is Nothing Then Return
+            If Now > since.AddSeconds(60) Then Throw New TimeoutException("Waited in vain for " & waiting)
             Thread.Sleep(100)
-        End While
-        Main.BeginInvoke(a)
+        Loop
     End Sub
 
     ''' <summary>Clicks a menu item or button of the main window and returns the form it opens.</summary>
@@ -71,7 +126,7 @@ Public Module Ui
         Return WaitForm(formName)
     End Function
 
-    Public Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20, Optional ByVal what As String = "Condition")
+    Public Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 60, Optional ByVal what As String = "Condition")
         Dim until As Date = Now.AddSeconds(seconds)
         While Not condition()
             If Now > until Then Throw New TimeoutException(what & " not met in time")
@@ -124,6 +179,7 @@ Public Module Ui
 
     ''' <summary>Shows the stacks of a language in the main window and selects the stack.</summary>
     Public Sub SelectStack(ByVal language As String, ByVal id As Long)
+        Settle()
         Run(Sub()
                 Main.doRefillLanguageList()
                 Main.cmbLang.SelectedItem = language
