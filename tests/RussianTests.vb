@@ -103,7 +103,9 @@ Public Class RussianTests
 
     <Fact>
     Public Sub VerbsDrillWhereAnEmptyBoxMatchesAFormThatDoesNotExist()
-        Drill(Function() Ui.Main.VerbsToolStripMenuItem, "frmRussianGrammarVerbs", 1, "прочитать — Perfective, Type 1", "present1=", "future1=прочитает", "present6=----")
+        ' The last of the 12 verbs comes from the 5.21 update that the first start runs.
+        Drill(Function() Ui.Main.VerbsToolStripMenuItem, "frmRussianGrammarVerbs", 11, "построить — Perfective, Type 2", "present1=", "future1=построит", "present6=----")
+        Assert.Equal(5.21, CDbl(Ui.Sql("SELECT GrammarVersion FROM Settings")))
     End Sub
 
     <Fact>

@@ -15,8 +15,9 @@ CREATE TABLE Settings (DefaultStacksLanguage TEXT, ProgressInsteadOfCount INTEGE
     TickerSpeed INTEGER, TickerBackColor TEXT(200), TickerForeColor TEXT(200), ID INTEGER PRIMARY KEY);
 
 -- The ID key lets the advanced editor write Settings back. Colours are stored as signed ARGB integers: white, a pale blue; the matching colours as the start-up upgrade sets them.
+-- GrammarVersion 5.2: the grammar template holds the verbs from before the 5.21 update, which the first start adds.
 INSERT INTO Settings VALUES ('', 1, -1, -2359297, 14, 3, 'English', 'Microsoft Sans Serif', 12, 'Microsoft Sans Serif', 12,
-    0, -4128769, -61, 5.21, 5.23, 2, '-1', '-16777216', 1);
+    0, -4128769, -61, 5.2, 5.23, 2, '-1', '-16777216', 1);
 
 CREATE TABLE Grammar (Language TEXT, L1 TEXT, L2 TEXT, Right INTEGER DEFAULT 0, Wrong INTEGER DEFAULT 0);
 
