@@ -23,6 +23,7 @@ Public Class clsVersionUpgrades
                 GrammarV = Double.Parse(R("GrammarVersion").ToString)
                 DBV = Double.Parse(R("DatabaseVersion").ToString)
             End If
+            R.Close()
         Catch ex As Exception                           'And these versions are only in the later databases.
             ' Reading a version column that does not exist raises this, marking a database from
             ' before the version columns; any other error keeps the defaults.

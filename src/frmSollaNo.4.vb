@@ -90,6 +90,7 @@ Partial Public Class frmSollaNo
             If TestMissedColumnReader.Read() Then
                 Dim c As String = TestMissedColumnReader("TotalMisses").ToString()
             End If
+            TestMissedColumnReader.Close()
         Catch ex As Exception
             If TypeOf ex Is IndexOutOfRangeException Then
                 If Not TestMissedColumnReader Is Nothing Then
@@ -133,6 +134,7 @@ Partial Public Class frmSollaNo
                 c = TestMissedColumnReader("MatchingARGB").ToString()
                 c = TestMissedColumnReader("MatchingQRGB").ToString()
             End If
+            TestMissedColumnReader.Close()
         Catch ex As Exception
             If TypeOf ex Is IndexOutOfRangeException Then
                 If Not TestMissedColumnReader Is Nothing Then
