@@ -55,8 +55,7 @@ Partial Public Class frmSollaNo
             ' VB's And does not short-circuit, so all four values are read even when the first is
             ' empty.
             If key.GetValue(Me.Name & "_x").ToString <> "" And key.GetValue(Me.Name & "_y").ToString <> "" And key.GetValue(Me.Name & "_w").ToString <> "" And key.GetValue(Me.Name & "_h").ToString <> "" Then
-                Me.Location = New Point(Integer.Parse(key.GetValue(Me.Name & "_x").ToString), Integer.Parse(key.GetValue(Me.Name & "_y").ToString))
-                Me.Size = New Size(Integer.Parse(key.GetValue(Me.Name & "_w").ToString), Integer.Parse(key.GetValue(Me.Name & "_h").ToString))
+                Me.Bounds = New Rectangle(Integer.Parse(key.GetValue(Me.Name & "_x").ToString), Integer.Parse(key.GetValue(Me.Name & "_y").ToString), Integer.Parse(key.GetValue(Me.Name & "_w").ToString), Integer.Parse(key.GetValue(Me.Name & "_h").ToString))
             End If
         Catch
         End Try

@@ -40,6 +40,8 @@ Public Class StartTests
         Thread.Sleep(3000) ' the splash
         Shell("windowmove " & window & " 150 120")
         Thread.Sleep(1000)
+        Shell("windowsize " & window & " 700 480")
+        Thread.Sleep(1000)
         Dim moved As String = Shell("getwindowgeometry " & window)
         Shell("windowactivate --sync " & window & " key --delay 300 alt+f q")
         Assert.True(program.WaitForExit(20000), "Quit ends the program")
