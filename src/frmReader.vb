@@ -103,6 +103,9 @@ Public Class frmReader
                 ReaderTip.Label1.Text = Translation.Trim
                 ReaderTip.OriginalLang = TextToTranslate.Trim
                 ReaderTip.Location = New Point(Cursor.Position.X + 20, Cursor.Position.Y + 20)
+                ' Mono applies TopMost only when it changes, and the window manager drops it while the
+                ' tip is hidden, so it is cleared first and set again.
+                ReaderTip.TopMost = False
                 ReaderTip.TopMost = True
                 ReaderTip.btnAdd.Enabled = True
                 ' The tip reaches the main form through this, to add the word to a stack.
@@ -121,6 +124,7 @@ Public Class frmReader
             ReaderTip.Label1.Text = "(no translation available)"
             ReaderTip.btnAdd.Enabled = False
             ReaderTip.Location = New Point(Cursor.Position.X + 20, Cursor.Position.Y + 20)
+            ReaderTip.TopMost = False
             ReaderTip.TopMost = True
             ReaderTip.SollaNo = Owner
             If Not ReaderTip.Visible Then

@@ -79,6 +79,7 @@ Partial Class frmReaderTip
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmReaderTip"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Word Translation"
         Me.GroupBox1.ResumeLayout(False)
         Me.ResumeLayout(False)

@@ -176,13 +176,40 @@ Public Class TickerReaderLinksTests
                       End Function)
     End Function
 
+    ''' <summary>
+    ''' Clicks the text at the character index on screen, as a user does, once the tip is hidden, and
+    ''' returns the tip once the pointer moved onto it reaches its text (the tip is on top there); it
+    ''' must show beside the word.
+    ''' </summary>
+    Private Shared Function ClickWordOnScreen(ByVal r As frmReader, ByVal index As Integer) As frmReaderTip
+        Dim tip As frmReaderTip = CType(Ui.Run(Function() Field(r, "ReaderTip")), frmReaderTip)
+        Dim over As Boolean = False
+        Ui.Settle()
+        Dim word As Point = Ui.Run(Function() r.txtText.PointToScreen(r.txtText.GetPositionFromCharIndex(index) + New Size(2, 4)))
+        Ui.Run(Sub()
+                   AddHandler tip.Label1.MouseMove, Sub() over = True
+                   Cursor.Position = word
+               End Sub)
+        StartTests.Shell("click 1")
+        Ui.WaitFor(Function() Ui.Run(Function()
+                                         If tip.Visible Then Cursor.Position = tip.Label1.PointToScreen(New Point(5, 5))
+                                         Return over
+                                     End Function), 10, "The pointer reaching the tip")
+        Dim corner As Point = Ui.Run(Function() tip.PointToScreen(Point.Empty))
+        Assert.InRange(corner.X - word.X, 20, 50)
+        Assert.InRange(corner.Y - word.Y, 20, 50)
+        Return tip
+    End Function
+
     <Fact>
     Public Sub ReadingPracticeTranslatesAClickedWordAndAddsItToANewOrExistingStack()
         WithTranslationServer(
             Sub()
-                Dim r As frmReader = OpenReader("Le chat dort.")
+                ' The words stand low, clear of a tip an earlier reader may have left on screen (under
+                ' Mono, Close does not close the tip while the reader is modal).
+                Dim r As frmReader = OpenReader(StrDup(10, vbLf) & "Le chat dort.")
                 Try
-                    Dim tip As frmReaderTip = ClickWord(r, 4)
+                    Dim tip As frmReaderTip = ClickWordOnScreen(r, 14)
                     Assert.Equal("cat", Ui.Run(Function() tip.Label1.Text))
                     Ui.Run(Sub() tip.cmbStack.Text = "Add New...")
                     Ui.Post(Sub() tip.btnAdd.PerformClick())
@@ -194,7 +221,8 @@ Public Class TickerReaderLinksTests
                     Ui.WaitFor(Function() Not Ui.Run(Function() tip.Visible))
                     Assert.Equal("cat|chat", Ui.Sql("SELECT English || '|' || Target FROM Words JOIN Stacks ON Stacks.ID = StackID WHERE Name = 'Lecture new' AND StackLanguage = 'French'"))
 
-                    tip = ClickWord(r, 4)
+                    ' Another letter: Mono takes a second click on the same spot for a double click.
+                    tip = ClickWordOnScreen(r, 15)
                     Ui.Run(Sub()
                                tip.cmbStack.Text = "Lecture"
                                tip.btnAdd.PerformClick()
@@ -202,7 +230,7 @@ Public Class TickerReaderLinksTests
                     Assert.Equal("cat|chat", Ui.Sql("SELECT English || '|' || Target FROM Words JOIN Stacks ON Stacks.ID = StackID WHERE Name = 'Lecture'"))
 
                     Ui.Run(Sub() r.cmbL1.Text = "French")
-                    Ui.Post(Sub() ClickWord(r, 4))
+                    Ui.Post(Sub() ClickWord(r, 14))
                     Assert.StartsWith("Choose Languages: Please choose a different language", Ui.AnswerMessage())
                 Finally
                     Ui.Run(Sub() r.btnClose.PerformClick())
