@@ -36,6 +36,8 @@ Public MustInherit Class frmStudy
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.StartPosition = FormStartPosition.CenterParent
+        ' The form grows with the controls ShowText sizes, also over its stored bounds.
+        Me.AutoSize = True
         lblQuestionLang.SetBounds(12, 12, 396, 20)
         lblWord.SetBounds(12, 34, 350, 40)
         lblWord.BorderStyle = BorderStyle.Fixed3D
@@ -77,9 +79,31 @@ Public MustInherit Class frmStudy
         If Not IsLearningOtherwiseMastering Then Array.Reverse(Languages)
         lblQuestionLang.Text = Languages(0)
         lblAnswerLang.Text = Languages(1)
-        lblWord.Font = IIf(IsLearningOtherwiseMastering, L2Font, L1Font)
         Me.Text = frmSollaNo.GeneralStrings.GetString(IIf(IsLearningOtherwiseMastering, "CurrentlyLearning", "CurrentlyMastering").ToString) & " - " & VocabForm.dgvStacks.SelectedRows(0).Cells(0).Value.ToString
         NextWord()
+    End Sub
+
+    ''' <summary>
+    ''' Shows a text in a control in the given font, the control sized to the text with the margin it
+    ''' has at the default font (Mono draws no line that does not fit) and at least as wide as given;
+    ''' the controls below it move by as much as it grows.
+    ''' </summary>
+    Protected Sub ShowText(ByVal c As Control, ByVal text As String, ByVal f As Font, ByVal width As Integer, ByVal margin As Integer)
+        Dim grow As Integer = f.Height + margin - c.Height
+        For Each other As Control In Me.Controls
+            If other.Top > c.Top Then other.Top += grow
+        Next
+        c.Font = f
+        c.Text = text
+        c.Size = New Size(Math.Max(width, TextRenderer.MeasureText(text, f).Width + margin), c.Height + grow)
+    End Sub
+
+    ''' <summary>
+    ''' Mono centres a form grown for large fonts on its owner even where its top is then off the
+    ''' screen, and stored bounds may put its bottom off; it is moved up or down onto the screen.
+    ''' </summary>
+    Private Sub frmStudy_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        Me.Top = Math.Max(0, Math.Min(Me.Top, Screen.FromControl(Me).WorkingArea.Bottom - Me.Height))
     End Sub
 
     ''' <summary>
@@ -98,6 +122,7 @@ Public MustInherit Class frmStudy
         SoundPath = FindRecording(CurrentWord.Foreign)
         btnPlay.Visible = SoundPath <> ""
         ShowWord()
+        btnPlay.Left = lblWord.Right + 6
         pbProgress.Value = CInt(Math.Min(100, VocabForm.CountProgress(IsLearningOtherwiseMastering)))
         lblProgress.Text = frmSollaNo.GeneralStrings.GetString("WordsLeftinPhase") & ": " & VocabForm.CountUnmarkedWords(IsLearningOtherwiseMastering).ToString
     End Sub
@@ -169,13 +194,12 @@ Public Class frmLearning
     End Sub
 
     Protected Overrides Sub ShowWord()
-        lblWord.Text = CurrentWord.Foreign
+        ShowText(lblWord, CurrentWord.Foreign, L2Font, 350, 21)
         Dim Choices As New ArrayList
         VocabForm.FindRandomWords(True, Choices, btnChoices.Count - 1, False, CurrentWord)
         Choices.Insert(VocabForm.RandomGenerator.GetNext(0, Choices.Count), CurrentWord)
         For i As Integer = 0 To btnChoices.Count - 1
-            btnChoices(i).Font = L1Font
-            btnChoices(i).Text = CType(Choices(i), clsVocabWord).English
+            ShowText(btnChoices(i), CType(Choices(i), clsVocabWord).English, L1Font, 396, 13)
         Next
         PlayRecording()
     End Sub

@@ -22,9 +22,8 @@ Public Class frmMastering
     End Sub
 
     Protected Overrides Sub ShowWord()
-        lblWord.Text = CurrentWord.English
-        txtAnswer.Font = L2Font
-        txtAnswer.Text = ""
+        ShowText(lblWord, CurrentWord.English, L1Font, 350, 21)
+        ShowText(txtAnswer, "", L2Font, 300, 7)
         txtAnswer.Focus()
     End Sub
 
