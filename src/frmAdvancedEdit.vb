@@ -12,14 +12,19 @@ Public Class frmAdvancedEdit
 
     Private Sub frmAdvancedEdit_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Nothing to write if no table has been loaded yet, or if nothing changed (a table without
-        ' a key, such as Settings, gives no update command). The row being edited is ended first.
-        If da IsNot Nothing And ds IsNot Nothing Then Me.BindingContext(dgv.DataSource).EndCurrentEdit()
+        ' a key, such as Settings, gives no update command). Edited rows were ended as their cells
+        ' were; the new row the grid began on entering its last row is cancelled first.
+        If da IsNot Nothing And ds IsNot Nothing Then Me.BindingContext(dgv.DataSource).CancelCurrentEdit()
         If da IsNot Nothing And ds IsNot Nothing AndAlso ds.HasChanges Then
             ' Update the database
             Dim obuilder As New SQLiteCommandBuilder(da)
             da.UpdateCommand = obuilder.GetUpdateCommand()
             da.DeleteCommand = obuilder.GetDeleteCommand()
             da.InsertCommand = obuilder.GetInsertCommand()
+            ' Mono's grid also adds a blank row to the table when its last row is entered.
+            For Each r As DataRow In ds.Tables(0).Select("", "", DataViewRowState.Added)
+                If r.ItemArray.All(Function(v) IsDBNull(v)) Then ds.Tables(0).Rows.Remove(r)
+            Next
             da.Update(ds)
         End If
         ' Refresh the owner's lists because raw edits may add, rename or remove stacks and
@@ -38,14 +43,18 @@ Public Class frmAdvancedEdit
     End Sub
 
     Private Sub UpdateDisplay()
-        ' Save edits to the previous table before the adapter is replaced.
-        If da IsNot Nothing And ds IsNot Nothing Then Me.BindingContext(dgv.DataSource).EndCurrentEdit()
+        ' Save edits to the previous table before the adapter is replaced, without the grid's new row.
+        If da IsNot Nothing And ds IsNot Nothing Then Me.BindingContext(dgv.DataSource).CancelCurrentEdit()
         If da IsNot Nothing And ds IsNot Nothing AndAlso ds.HasChanges Then
             ' Update the database
             Dim obuilder As New SQLiteCommandBuilder(da)
             da.UpdateCommand = obuilder.GetUpdateCommand()
             da.DeleteCommand = obuilder.GetDeleteCommand()
             da.InsertCommand = obuilder.GetInsertCommand()
+            ' Mono's grid also adds a blank row to the table when its last row is entered.
+            For Each r As DataRow In ds.Tables(0).Select("", "", DataViewRowState.Added)
+                If r.ItemArray.All(Function(v) IsDBNull(v)) Then ds.Tables(0).Rows.Remove(r)
+            Next
             da.Update(ds)
         End If
 
@@ -64,6 +73,12 @@ Public Class frmAdvancedEdit
             ' read-only.
             If dgv.Columns.Item(i).Name.ToUpper.Contains("ID") Then dgv.Columns.Item(i).ReadOnly = True
         Next
+    End Sub
+
+    Private Sub dgv_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellEndEdit
+        ' Mono's grid ends a row's edit only when its position moves, and cancels it when the new
+        ' row is entered, so each cell's edit ends the row's.
+        Me.BindingContext(dgv.DataSource).EndCurrentEdit()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

@@ -228,7 +228,8 @@ Public Class StackTests
 
     <Fact>
     Public Sub AdvancedEditorWritesEditsBackOnSwitchAndClose()
-        Dim id As Long = Ui.AddStack("Raw", "Gaulish", 1)
+        Dim id As Long = Ui.AddStack("Raw", "Gaulish", 3)
+        Dim stacks As Object = Ui.Sql("SELECT COUNT(*) FROM Stacks")
         Ui.SelectStack("Gaulish", id)
         Ui.Run(Sub() Ui.Main.AdvancedEditingInterfaceToolStripMenuItem.Visible = True)
         Try
@@ -243,12 +244,15 @@ Public Class StackTests
                                       dgv.CurrentCell = r.Cells(column)
                                       dgv.BeginEdit(True)
                                       dgv.EditingControl.Text = value
-                                      dgv.EndEdit()
+                                      ' Enter, the way a key press reaches the grid; from the last row it moves into the new row.
+                                      GetType(Control).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv.EditingControl, New Object() {Keys.Enter})
                                   End Sub)
                        End Sub
             edit("Name", id.ToString, "Cooked")
             Ui.Run(Sub() table.SelectedIndex = 1)
             Assert.Equal("Cooked", Ui.Sql("SELECT Name FROM Stacks WHERE ID = @p0", id))
+            Assert.Equal(stacks, Ui.Sql("SELECT COUNT(*) FROM Stacks"))
+            Assert.Equal(3, Ui.Run(Function() dgv.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow AndAlso id.Equals(r.Cells("StackID").Value))))
             edit("Target", Ui.Sql("SELECT ID FROM Words WHERE StackID = @p0", id).ToString, "bratu")
             Ui.Run(Sub() table.SelectedIndex = 2)
             edit("DaysBeforeStale", "1", "15")
@@ -256,6 +260,7 @@ Public Class StackTests
             Ui.WaitFor(Function() Not Ui.Run(Function() f.Visible))
             Assert.Equal("bratu", Ui.Sql("SELECT Target FROM Words WHERE StackID = @p0", id))
             Assert.Equal(15L, Ui.Sql("SELECT DaysBeforeStale FROM Settings"))
+            Assert.Equal(1L, Ui.Sql("SELECT COUNT(*) FROM Settings"))
             Ui.Sql("UPDATE Settings SET DaysBeforeStale = 14")
             Assert.Equal("Cooked", Ui.Run(Function() Ui.Main.dgvStacks.Rows(0).Cells(0).Value))
         Finally
