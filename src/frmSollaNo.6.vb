@@ -513,10 +513,11 @@ Partial Public Class frmSollaNo
     Private Sub ReadingPracticeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadingPracticeToolStripMenuItem.Click
         Dim ReadingPracticeSelector As New frmReader
         ReadingPracticeSelector.Owner = Me
-        ReadingPracticeSelector.ShowDialog()
-        ' ShowDialog blocks until the reader closes, so the stack list is refreshed only after
-        ' reading practice ends.
-        doRefreshStackList()
+        ' Shown modeless: under Mono, once the reader's Open File dialog has closed, a modal reader
+        ' takes the focus back from its tip, whose stack list then takes no mouse or keys. The stack
+        ' list is refreshed once reading practice ends.
+        AddHandler ReadingPracticeSelector.FormClosed, Sub() doRefreshStackList()
+        ReadingPracticeSelector.Show()
     End Sub
 
     Private Sub MergeStacksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MergeStacksToolStripMenuItem.Click

@@ -201,40 +201,56 @@ Public Class TickerReaderLinksTests
         Return tip
     End Function
 
+    ''' <summary>Clicks a control on screen with the mouse, at the given point or at its middle.</summary>
+    Private Shared Sub ClickOnScreen(ByVal c As Control, Optional ByVal x As Integer = -1, Optional ByVal y As Integer = -1)
+        Dim p As Point = Ui.Run(Function() c.PointToScreen(New Point(If(x < 0, c.Width \ 2, x), If(y < 0, c.Height \ 2, y))))
+        StartTests.Shell("mousemove " & p.X & " " & p.Y & " click 1")
+    End Sub
+
+    ''' <summary>Opens the tip's stack list with a click on its arrow and clicks the item with the text.</summary>
+    Private Shared Sub ChooseStackOnScreen(ByVal tip As frmReaderTip, ByVal text As String)
+        Dim c As ComboBox = tip.cmbStack
+        ClickOnScreen(c, Ui.Run(Function() c.Width - 8))
+        Ui.WaitFor(Function() Ui.Run(Function() c.DroppedDown), 10, "The stack list opening")
+        ClickOnScreen(c, 10, Ui.Run(Function() c.Height + c.ItemHeight * c.Items.IndexOf(text) + c.ItemHeight \ 2))
+        Ui.WaitFor(Function() Ui.Run(Function() c.Text = text And Not c.DroppedDown), 10, "The stack chosen")
+    End Sub
+
     <Fact>
     Public Sub ReadingPracticeTranslatesAClickedWordAndAddsItToANewOrExistingStack()
         WithTranslationServer(
             Sub()
-                ' The words stand low, clear of a tip an earlier reader may have left on screen (under
-                ' Mono, Close does not close the tip while the reader is modal).
                 Dim r As frmReader = OpenReader(StrDup(10, vbLf) & "Le chat dort.")
-                Try
-                    Dim tip As frmReaderTip = ClickWordOnScreen(r, 14)
-                    Assert.Equal("cat", Ui.Run(Function() tip.Label1.Text))
-                    Ui.Run(Sub() tip.cmbStack.Text = "Add New...")
-                    Ui.Post(Sub() tip.btnAdd.PerformClick())
-                    Dim box As frmInputBoxReplacement = CType(Ui.WaitForm("frmInputBoxReplacement"), frmInputBoxReplacement)
-                    Ui.Run(Sub()
-                               box.txtInput.Text = "Lecture new"
-                               box.btnOK.PerformClick()
-                           End Sub)
-                    Ui.WaitFor(Function() Not Ui.Run(Function() tip.Visible))
-                    Assert.Equal("cat|chat", Ui.Sql("SELECT English || '|' || Target FROM Words JOIN Stacks ON Stacks.ID = StackID WHERE Name = 'Lecture new' AND StackLanguage = 'French'"))
+                Dim tip As frmReaderTip = ClickWordOnScreen(r, 14)
+                Assert.Equal("cat", Ui.Run(Function() tip.Label1.Text))
+                ChooseStackOnScreen(tip, "Add New...")
+                ClickOnScreen(tip.btnAdd)
+                Dim box As frmInputBoxReplacement = CType(Ui.WaitForm("frmInputBoxReplacement"), frmInputBoxReplacement)
+                Ui.Run(Sub()
+                           box.txtInput.Text = "Lecture new"
+                           box.btnOK.PerformClick()
+                       End Sub)
+                Ui.WaitFor(Function() Not Ui.Run(Function() tip.Visible))
+                Assert.Equal("cat|chat", Ui.Sql("SELECT English || '|' || Target FROM Words JOIN Stacks ON Stacks.ID = StackID WHERE Name = 'Lecture new' AND StackLanguage = 'French'"))
 
-                    ' Another letter: Mono takes a second click on the same spot for a double click.
-                    tip = ClickWordOnScreen(r, 15)
-                    Ui.Run(Sub()
-                               tip.cmbStack.Text = "Lecture"
-                               tip.btnAdd.PerformClick()
-                           End Sub)
-                    Assert.Equal("cat|chat", Ui.Sql("SELECT English || '|' || Target FROM Words JOIN Stacks ON Stacks.ID = StackID WHERE Name = 'Lecture'"))
+                ' Another letter: Mono takes a second click on the same spot for a double click.
+                tip = ClickWordOnScreen(r, 15)
+                ChooseStackOnScreen(tip, "Lecture")
+                ClickOnScreen(tip.btnAdd)
+                Ui.WaitFor(Function() Not Ui.Run(Function() tip.Visible))
+                Assert.Equal("cat|chat", Ui.Sql("SELECT English || '|' || Target FROM Words JOIN Stacks ON Stacks.ID = StackID WHERE Name = 'Lecture'"))
 
-                    Ui.Run(Sub() r.cmbL1.Text = "French")
-                    Ui.Post(Sub() ClickWord(r, 14))
-                    Assert.StartsWith("Choose Languages: Please choose a different language", Ui.AnswerMessage())
-                Finally
-                    Ui.Run(Sub() r.btnClose.PerformClick())
-                End Try
+                Ui.Run(Sub() r.cmbL1.Text = "French")
+                Ui.Post(Sub() ClickWord(r, 14))
+                Assert.StartsWith("Choose Languages: Please choose a different language", Ui.AnswerMessage())
+
+                ' Quit takes the tip off the screen, and the main window then lists the new stack.
+                Ui.Run(Sub() r.cmbL1.Text = "English")
+                tip = ClickWordOnScreen(r, 16)
+                ClickOnScreen(r.btnClose)
+                Ui.WaitFor(Function() Ui.Run(Function() r.IsDisposed))
+                Assert.False(Ui.Run(Function() tip.Visible))
+                Assert.Contains("Lecture new", Ui.Run(Function() Ui.Main.dgvStacks.Rows.Cast(Of DataGridViewRow).Select(Function(row) row.Cells(0).Value.ToString).ToList))
             End Sub)
     End Sub
 
