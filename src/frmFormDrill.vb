@@ -57,7 +57,33 @@ Public Class frmFormDrill
             rdOpt5.Font = SmallFont
             rdOpt6.Font = SmallFont
             rdOpt7.Font = SmallFont
+            ' Under Mono a choice whose text does not fit it is left blank, so the choices are sized
+            ' to the font (with the margin they have at the default font) and to their texts, and the
+            ' group, the controls below it and the form grow by as much.
+            Dim Choices() As RadioButton = {rdOpt1, rdOpt2, rdOpt3, rdOpt4, rdOpt5, rdOpt6, rdOpt7}
+            Dim ChoiceHeight As Integer = SmallFont.Height + 5
+            Dim ChoiceWidth As Integer = rdOpt1.Width
+            For Each rd As RadioButton In Choices
+                ChoiceWidth = Math.Max(ChoiceWidth, TextRenderer.MeasureText(rd.Text, SmallFont).Width + 24)
+            Next
+            Dim Grow As New Size(ChoiceWidth - rdOpt1.Width, 7 * (ChoiceHeight - rdOpt1.Height))
+            For i As Integer = 0 To 6
+                Choices(i).SetBounds(rdOpt1.Left, rdOpt1.Top + i * (ChoiceHeight + 2), ChoiceWidth, ChoiceHeight)
+            Next
+            For Each c As Control In Me.Controls
+                If c.Top > GroupBox2.Top Then c.Top += Grow.Height
+            Next
+            GroupBox2.Size += Grow
+            Button1.Left += Grow.Width
+            Me.ClientSize += Grow
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The form grown for large fonts is moved up or down onto the screen, as the study forms are.
+    ''' </summary>
+    Private Sub frmFormDrill_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        Me.Top = Math.Max(0, Math.Min(Me.Top, Screen.FromControl(Me).WorkingArea.Bottom - Me.Height))
     End Sub
 
     Private Sub rdOpts_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdOpt1.Click, rdOpt2.Click, rdOpt3.Click, rdOpt4.Click, rdOpt5.Click, rdOpt6.Click, rdOpt7.Click

@@ -80,15 +80,29 @@ Public Class RomanceDrillTests
     End Sub
 
     <Theory>
-    <InlineData("FrenchGrammarDrillsToolStripMenuItem", "French")>
-    <InlineData("ItalianGrammarDrillsToolStripMenuItem", "Italian")>
-    <InlineData("SpanishGrammarDrillsToolStripMenuItem", "Spanish")>
-    Public Sub FormDrillScoresRightAndWrongChoices(ByVal menu As String, ByVal language As String)
+    <InlineData("FrenchGrammarDrillsToolStripMenuItem", "French", 72)>
+    <InlineData("ItalianGrammarDrillsToolStripMenuItem", "Italian", 16)>
+    <InlineData("SpanishGrammarDrillsToolStripMenuItem", "Spanish", 12)>
+    Public Sub FormDrillScoresRightAndWrongChoices(ByVal menu As String, ByVal language As String, ByVal fontSize As Integer)
         Dim oldLanguage As String = Ui.Run(Function() Ui.Main.cmbLang.Text)
+        Dim size As Object = Ui.Sql("SELECT FontSizeAnswers FROM Settings")
+        Ui.Sql("UPDATE Settings SET FontSizeAnswers = @p0", fontSize)
         Dim f As Form = Ui.Open(MenuItem(menu), "frmFormDrill")
+        Ui.Sql("UPDATE Settings SET FontSizeAnswers = @p0", size)
         Try
             Dim question As Label = CType(f.Controls("lblQuestion"), Label)
-            Dim choices As List(Of RadioButton) = Ui.Run(Function() f.Controls("GroupBox2").Controls.OfType(Of RadioButton).ToList)
+            Dim choices As List(Of RadioButton) = Ui.Run(Function() f.Controls("GroupBox2").Controls.OfType(Of RadioButton).OrderBy(Function(c) c.Top).ToList)
+            ' In the answer font each choice holds its text on one line beside its round button (Mono
+            ' draws no text that does not fit), above the next choice and inside the group, and the
+            ' window stays on the screen; at the default font the layout is as designed.
+            Dim rows As Rectangle() = Ui.Run(Function() choices.Select(Function(c) c.Bounds).ToArray)
+            Dim texts As Size() = Ui.Run(Function() choices.Select(Function(c) TextRenderer.MeasureText(c.Text, c.Font)).ToArray)
+            For i As Integer = 0 To 6
+                Assert.True(rows(i).Height >= texts(i).Height AndAlso rows(i).Width >= texts(i).Width + 17, rows(i).ToString & " " & texts(i).ToString)
+                Assert.True(rows(i).Bottom <= If(i < 6, rows(i + 1).Top, Ui.Run(Function() f.Controls("GroupBox2").ClientSize.Height)))
+            Next
+            Assert.True(Ui.Run(Function() f.Controls("GroupBox2").Bottom <= f.Controls("Button1").Top AndAlso Screen.FromControl(f).WorkingArea.Contains(f.Bounds)))
+            If fontSize = 12 Then Assert.Equal(New Size(404, 326), Ui.Run(Function() f.ClientSize))
             Dim prompt As String = Ui.Run(Function() question.Text)
             Dim right As String = CStr(Ui.Sql("SELECT L2 FROM Grammar WHERE Language = @p0 AND L1 = @p1", language, prompt))
             Assert.Equal(7, choices.Count)
