@@ -221,36 +221,40 @@ Public Class TickerReaderLinksTests
         WithTranslationServer(
             Sub()
                 Dim r As frmReader = OpenReader(StrDup(10, vbLf) & "Le chat dort.")
-                Dim tip As frmReaderTip = ClickWordOnScreen(r, 14)
-                Assert.Equal("cat", Ui.Run(Function() tip.Label1.Text))
-                ChooseStackOnScreen(tip, "Add New...")
-                ClickOnScreen(tip.btnAdd)
-                Dim box As frmInputBoxReplacement = CType(Ui.WaitForm("frmInputBoxReplacement"), frmInputBoxReplacement)
-                Ui.Run(Sub()
-                           box.txtInput.Text = "Lecture new"
-                           box.btnOK.PerformClick()
-                       End Sub)
-                Ui.WaitFor(Function() Not Ui.Run(Function() tip.Visible))
-                Assert.Equal("cat|chat", Ui.Sql("SELECT English || '|' || Target FROM Words JOIN Stacks ON Stacks.ID = StackID WHERE Name = 'Lecture new' AND StackLanguage = 'French'"))
+                Try
+                    Dim tip As frmReaderTip = ClickWordOnScreen(r, 14)
+                    Assert.Equal("cat", Ui.Run(Function() tip.Label1.Text))
+                    ChooseStackOnScreen(tip, "Add New...")
+                    ClickOnScreen(tip.btnAdd)
+                    Dim box As frmInputBoxReplacement = CType(Ui.WaitForm("frmInputBoxReplacement"), frmInputBoxReplacement)
+                    Ui.Run(Sub()
+                               box.txtInput.Text = "Lecture new"
+                               box.btnOK.PerformClick()
+                           End Sub)
+                    Ui.WaitFor(Function() Not Ui.Run(Function() tip.Visible))
+                    Assert.Equal("cat|chat", Ui.Sql("SELECT English || '|' || Target FROM Words JOIN Stacks ON Stacks.ID = StackID WHERE Name = 'Lecture new' AND StackLanguage = 'French'"))
 
-                ' Another letter: Mono takes a second click on the same spot for a double click.
-                tip = ClickWordOnScreen(r, 15)
-                ChooseStackOnScreen(tip, "Lecture")
-                ClickOnScreen(tip.btnAdd)
-                Ui.WaitFor(Function() Not Ui.Run(Function() tip.Visible))
-                Assert.Equal("cat|chat", Ui.Sql("SELECT English || '|' || Target FROM Words JOIN Stacks ON Stacks.ID = StackID WHERE Name = 'Lecture'"))
+                    ' Another letter: Mono takes a second click on the same spot for a double click.
+                    tip = ClickWordOnScreen(r, 15)
+                    ChooseStackOnScreen(tip, "Lecture")
+                    ClickOnScreen(tip.btnAdd)
+                    Ui.WaitFor(Function() Not Ui.Run(Function() tip.Visible))
+                    Assert.Equal("cat|chat", Ui.Sql("SELECT English || '|' || Target FROM Words JOIN Stacks ON Stacks.ID = StackID WHERE Name = 'Lecture'"))
 
-                Ui.Run(Sub() r.cmbL1.Text = "French")
-                Ui.Post(Sub() ClickWord(r, 14))
-                Assert.StartsWith("Choose Languages: Please choose a different language", Ui.AnswerMessage())
+                    Ui.Run(Sub() r.cmbL1.Text = "French")
+                    Ui.Post(Sub() ClickWord(r, 14))
+                    Assert.StartsWith("Choose Languages: Please choose a different language", Ui.AnswerMessage())
 
-                ' Quit takes the tip off the screen, and the main window then lists the new stack.
-                Ui.Run(Sub() r.cmbL1.Text = "English")
-                tip = ClickWordOnScreen(r, 16)
-                ClickOnScreen(r.btnClose)
-                Ui.WaitFor(Function() Ui.Run(Function() r.IsDisposed))
-                Assert.False(Ui.Run(Function() tip.Visible))
-                Assert.Contains("Lecture new", Ui.Run(Function() Ui.Main.dgvStacks.Rows.Cast(Of DataGridViewRow).Select(Function(row) row.Cells(0).Value.ToString).ToList))
+                    ' Quit takes the tip off the screen, and the main window then lists the new stack.
+                    Ui.Run(Sub() r.cmbL1.Text = "English")
+                    tip = ClickWordOnScreen(r, 16)
+                    ClickOnScreen(r.btnClose)
+                    Ui.WaitFor(Function() Ui.Run(Function() r.IsDisposed))
+                    Assert.False(Ui.Run(Function() tip.Visible))
+                    Assert.Contains("Lecture new", Ui.Run(Function() Ui.Main.dgvStacks.Rows.Cast(Of DataGridViewRow).Select(Function(row) row.Cells(0).Value.ToString).ToList))
+                Finally
+                    Ui.Run(Sub() If Not r.IsDisposed Then r.btnClose.PerformClick())
+                End Try
             End Sub)
     End Sub
 
