@@ -70,12 +70,17 @@ Public Class frmFormDrill
             For i As Integer = 0 To 6
                 Choices(i).SetBounds(rdOpt1.Left, rdOpt1.Top + i * (ChoiceHeight + 2), ChoiceWidth, ChoiceHeight)
             Next
+            ' The question box grows to the lines its text wraps to in the word font, and the group
+            ' and all below it move down by as much.
+            Dim QuestionGrow As Integer = Math.Max(0, lblQuestion.GetPreferredSize(New Size(lblQuestion.ClientSize.Width, 0)).Height - lblQuestion.ClientSize.Height)
+            lblQuestion.Height += QuestionGrow
             For Each c As Control In Me.Controls
-                If c.Top > GroupBox2.Top Then c.Top += Grow.Height
+                If c.Top > GroupBox2.Top Then c.Top += Grow.Height + QuestionGrow
             Next
+            GroupBox2.Top += QuestionGrow
             GroupBox2.Size += Grow
             Button1.Left += Grow.Width
-            Me.ClientSize += Grow
+            Me.ClientSize += Grow + New Size(0, QuestionGrow)
         End If
     End Sub
 

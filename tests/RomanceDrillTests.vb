@@ -80,15 +80,15 @@ Public Class RomanceDrillTests
     End Sub
 
     <Theory>
-    <InlineData("FrenchGrammarDrillsToolStripMenuItem", "French", 72)>
-    <InlineData("ItalianGrammarDrillsToolStripMenuItem", "Italian", 16)>
-    <InlineData("SpanishGrammarDrillsToolStripMenuItem", "Spanish", 12)>
-    Public Sub FormDrillScoresRightAndWrongChoices(ByVal menu As String, ByVal language As String, ByVal fontSize As Integer)
+    <InlineData("FrenchGrammarDrillsToolStripMenuItem", "French", 28, 72)>
+    <InlineData("ItalianGrammarDrillsToolStripMenuItem", "Italian", 72, 16)>
+    <InlineData("SpanishGrammarDrillsToolStripMenuItem", "Spanish", 12, 12)>
+    Public Sub FormDrillScoresRightAndWrongChoices(ByVal menu As String, ByVal language As String, ByVal wordSize As Integer, ByVal fontSize As Integer)
         Dim oldLanguage As String = Ui.Run(Function() Ui.Main.cmbLang.Text)
-        Dim size As Object = Ui.Sql("SELECT FontSizeAnswers FROM Settings")
-        Ui.Sql("UPDATE Settings SET FontSizeAnswers = @p0", fontSize)
+        Dim sizes As Object() = {Ui.Sql("SELECT FontSize FROM Settings"), Ui.Sql("SELECT FontSizeAnswers FROM Settings")}
+        Ui.Sql("UPDATE Settings SET FontSize = @p0, FontSizeAnswers = @p1", wordSize, fontSize)
         Dim f As Form = Ui.Open(MenuItem(menu), "frmFormDrill")
-        Ui.Sql("UPDATE Settings SET FontSizeAnswers = @p0", size)
+        Ui.Sql("UPDATE Settings SET FontSize = @p0, FontSizeAnswers = @p1", sizes)
         Try
             Dim question As Label = CType(f.Controls("lblQuestion"), Label)
             Dim choices As List(Of RadioButton) = Ui.Run(Function() f.Controls("GroupBox2").Controls.OfType(Of RadioButton).OrderBy(Function(c) c.Top).ToList)
@@ -101,6 +101,9 @@ Public Class RomanceDrillTests
                 Assert.True(rows(i).Height >= texts(i).Height AndAlso rows(i).Width >= texts(i).Width + 17, rows(i).ToString & " " & texts(i).ToString)
                 Assert.True(rows(i).Bottom <= If(i < 6, rows(i + 1).Top, Ui.Run(Function() f.Controls("GroupBox2").ClientSize.Height)))
             Next
+            ' The question box holds the lines its text wraps to in the word font, above the group.
+            Dim lines As Size = Ui.Run(Function() TextRenderer.MeasureText(question.Text, question.Font, New Size(question.ClientSize.Width, 0), TextFormatFlags.WordBreak))
+            Assert.True(Ui.Run(Function() question.ClientSize.Height >= lines.Height AndAlso question.Bottom <= f.Controls("GroupBox2").Top), lines.ToString)
             Assert.True(Ui.Run(Function() f.Controls("GroupBox2").Bottom <= f.Controls("Button1").Top AndAlso Screen.FromControl(f).WorkingArea.Contains(f.Bounds)))
             If fontSize = 12 Then Assert.Equal(New Size(404, 326), Ui.Run(Function() f.ClientSize))
             Dim prompt As String = Ui.Run(Function() question.Text)
