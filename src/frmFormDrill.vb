@@ -80,15 +80,25 @@ Public Class frmFormDrill
             GroupBox2.Top += QuestionGrow
             GroupBox2.Size += Grow
             Button1.Left += Grow.Width
-            Me.ClientSize += Grow + New Size(0, QuestionGrow)
+            ' A scrolling form keeps its height; what it scrolls over grows.
+            Me.ClientSize += Grow + New Size(0, If(Me.AutoScroll, 0, QuestionGrow))
         End If
     End Sub
 
     ''' <summary>
-    ''' The form grown for large fonts is moved up or down onto the screen, as the study forms are.
+    ''' The form grown for large fonts is moved up or down onto the screen, as the study forms are;
+    ''' one taller than the screen keeps to its height and scrolls.
     ''' </summary>
     Private Sub frmFormDrill_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        Me.Top = Math.Max(0, Math.Min(Me.Top, Screen.FromControl(Me).WorkingArea.Bottom - Me.Height))
+        Dim Area As Rectangle = Screen.FromControl(Me).WorkingArea
+        Me.AutoScroll = Me.Height > Area.Height
+        If Me.AutoScroll Then
+            ' It is widened by the scroll bar, so that only its height scrolls, and Mono scrolls to
+            ' the active control, so the question is made active to show it first rather than Close.
+            Me.Size = New Size(Me.Width + SystemInformation.VerticalScrollBarWidth, Area.Height)
+            Me.ActiveControl = lblQuestion
+        End If
+        Me.Top = Math.Max(Area.Top, Math.Min(Me.Top, Area.Bottom - Me.Height))
     End Sub
 
     Private Sub rdOpts_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdOpt1.Click, rdOpt2.Click, rdOpt3.Click, rdOpt4.Click, rdOpt5.Click, rdOpt6.Click, rdOpt7.Click

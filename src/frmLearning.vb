@@ -99,11 +99,12 @@ Public MustInherit Class frmStudy
     End Sub
 
     ''' <summary>
-    ''' Mono centres a form grown for large fonts on its owner even where its top is then off the
-    ''' screen, and stored bounds may put its bottom off; it is moved up or down onto the screen.
+    ''' Mono centres a form grown for large fonts on its owner even where its top or left is then
+    ''' off the screen, and stored bounds may put its bottom off; it is moved onto the screen.
     ''' </summary>
     Private Sub frmStudy_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        Me.Top = Math.Max(0, Math.Min(Me.Top, Screen.FromControl(Me).WorkingArea.Bottom - Me.Height))
+        Dim Area As Rectangle = Screen.FromControl(Me).WorkingArea
+        Me.Location = New Point(Math.Max(Area.Left, Math.Min(Me.Left, Area.Right - Me.Width)), Math.Max(Area.Top, Math.Min(Me.Top, Area.Bottom - Me.Height)))
     End Sub
 
     ''' <summary>

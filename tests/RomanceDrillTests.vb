@@ -80,7 +80,7 @@ Public Class RomanceDrillTests
     End Sub
 
     <Theory>
-    <InlineData("FrenchGrammarDrillsToolStripMenuItem", "French", 28, 72)>
+    <InlineData("FrenchGrammarDrillsToolStripMenuItem", "French", 72, 72)>
     <InlineData("ItalianGrammarDrillsToolStripMenuItem", "Italian", 72, 16)>
     <InlineData("SpanishGrammarDrillsToolStripMenuItem", "Spanish", 12, 12)>
     Public Sub FormDrillScoresRightAndWrongChoices(ByVal menu As String, ByVal language As String, ByVal wordSize As Integer, ByVal fontSize As Integer)
@@ -94,7 +94,8 @@ Public Class RomanceDrillTests
             Dim choices As List(Of RadioButton) = Ui.Run(Function() f.Controls("GroupBox2").Controls.OfType(Of RadioButton).OrderBy(Function(c) c.Top).ToList)
             ' In the answer font each choice holds its text on one line beside its round button (Mono
             ' draws no text that does not fit), above the next choice and inside the group, and the
-            ' window stays on the screen; at the default font the layout is as designed.
+            ' window stays on the screen, scrolling down to Close where it is taller; at the default
+            ' font the layout is as designed.
             Dim rows As Rectangle() = Ui.Run(Function() choices.Select(Function(c) c.Bounds).ToArray)
             Dim texts As Size() = Ui.Run(Function() choices.Select(Function(c) TextRenderer.MeasureText(c.Text, c.Font)).ToArray)
             For i As Integer = 0 To 6
@@ -104,7 +105,7 @@ Public Class RomanceDrillTests
             ' The question box holds the lines its text wraps to in the word font, above the group.
             Dim lines As Size = Ui.Run(Function() TextRenderer.MeasureText(question.Text, question.Font, New Size(question.ClientSize.Width, 0), TextFormatFlags.WordBreak))
             Assert.True(Ui.Run(Function() question.ClientSize.Height >= lines.Height AndAlso question.Bottom <= f.Controls("GroupBox2").Top), lines.ToString)
-            Assert.True(Ui.Run(Function() f.Controls("GroupBox2").Bottom <= f.Controls("Button1").Top AndAlso Screen.FromControl(f).WorkingArea.Contains(f.Bounds)))
+            Assert.True(Ui.Run(Function() f.Controls("GroupBox2").Bottom <= f.Controls("Button1").Top AndAlso Screen.FromControl(f).WorkingArea.Contains(f.Bounds) AndAlso (f.Controls("Button1").Bottom <= f.ClientSize.Height OrElse f.VerticalScroll.Visible)))
             If fontSize = 12 Then Assert.Equal(New Size(404, 326), Ui.Run(Function() f.ClientSize))
             Dim prompt As String = Ui.Run(Function() question.Text)
             Dim right As String = CStr(Ui.Sql("SELECT L2 FROM Grammar WHERE Language = @p0 AND L1 = @p1", language, prompt))

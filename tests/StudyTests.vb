@@ -45,16 +45,18 @@ Public Class StudyTests
 
     <Fact>
     Public Sub AnUnattemptedStackIsLearnedThenMastered()
-        Dim id As Long = Ui.AddStack("Tagalog A", "Tagalog", 8)
+        Dim id As Long = Ui.AddStack("Tagalog phrases A", "Tagalog", 8)
         Ui.SelectStack("Tagalog", id)
         ' At the largest word font the settings offer each choice holds its translation on one line
-        ' with the room Mono's button needs to draw it (4 pixels above and below, 1 at each side).
+        ' with the room Mono's button needs to draw it (4 pixels above and below, 1 at each side),
+        ' and the window, wider than the main window it is centred on, lies on the screen.
         Dim size As Object = Ui.Sql("SELECT FontSize FROM Settings")
         Ui.Sql("UPDATE Settings SET FontSize = 72")
         Dim f As frmLearning = Study(Of frmLearning)(Ui.Main.StudySelectedStackToolStripMenuItem)
         Ui.Sql("UPDATE Settings SET FontSize = @p0", size)
         Dim room As Size() = Ui.Run(Function() f.btnChoices.Select(Function(b) b.Size - TextRenderer.MeasureText(b.Text, b.Font)).ToArray)
         Assert.All(room, Sub(r) Assert.True(r.Width >= 2 AndAlso r.Height >= 8, r.ToString))
+        Assert.True(Ui.Run(Function() Screen.FromControl(f).WorkingArea.Contains(f.Bounds)), Ui.Run(Function() f.Bounds.ToString))
         Assert.Equal({"Tagalog:", "English:"}, Ui.Run(Function() {f.lblQuestionLang.Text, f.lblAnswerLang.Text}))
         For i As Integer = 1 To 3
             Learn(f, True)
