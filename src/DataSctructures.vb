@@ -131,10 +131,10 @@ Public Class ImportData
     Private Stacks As New ArrayList
 
     Public Function LoadImport(ByVal filename As String, ByVal Stackname As String, ByVal delim As String, Optional ByVal fallbackStackLanguage As String = "Unknown", Optional ByVal fallbackStackComment As String = "") As Boolean
+        Dim InFileStream As TextReader = Nothing
         Try
             Dim newline As String
             Stacks.Clear()
-            Dim InFileStream As TextReader
             Try
                 InFileStream = New StreamReader(filename, True)
             Catch inFileStreamException As Exception
@@ -192,7 +192,7 @@ Public Class ImportData
                 If Not newline.Trim = "" Then
                     Dim vocabParts() As String = newline.Split(delim.Chars(0))
 
-                    If Not vocabParts.Length = 0 Then
+                    If vocabParts.Length > English_Column And vocabParts.Length > Foreign_Column Then
 
 
                         Dim newWord As New WordClass(vocabParts(English_Column), vocabParts(Foreign_Column))
@@ -231,13 +231,13 @@ Public Class ImportData
                             End If
                         End If
                         Try
-                            If Not learned_column = -1 Then
-                                If Not vocabParts(learned_column).Trim = "0" And Not vocabParts(learned_column).Trim = "no" And Not vocabParts(learned_column).Trim = "false" Then
+                            If Not learned_column = -1 AndAlso vocabParts.Length > learned_column Then
+                                If Not vocabParts(learned_column).Trim.ToLower = "0" And Not vocabParts(learned_column).Trim.ToLower = "no" And Not vocabParts(learned_column).Trim.ToLower = "false" Then
                                     newWord.import_Learned = True
                                 End If
                             End If
-                            If Not mastered_column = -1 Then
-                                If Not vocabParts(mastered_column).Trim = "0" And Not vocabParts(mastered_column).Trim = "no" And Not vocabParts(mastered_column).Trim = "false" Then
+                            If Not mastered_column = -1 AndAlso vocabParts.Length > mastered_column Then
+                                If Not vocabParts(mastered_column).Trim.ToLower = "0" And Not vocabParts(mastered_column).Trim.ToLower = "no" And Not vocabParts(mastered_column).Trim.ToLower = "false" Then
                                     newWord.import_Mastered = True
                                 End If
                             End If
@@ -256,6 +256,7 @@ Public Class ImportData
 
             Return True
         Catch importException As Exception
+            If InFileStream IsNot Nothing Then InFileStream.Close()
             MsgBox("A problem was encountered while importing the data." & vbNewLine & vbNewLine & "If you would like, you may e-mail the file to support@vocabhelp.example for assistance.", MsgBoxStyle.Exclamation, "Problem Encountered")
             Return False
         End Try

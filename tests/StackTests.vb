@@ -285,5 +285,11 @@ Public Class StackTests
         Assert.Equal("n2", Ui.Sql("SELECT Comments FROM Stacks WHERE Name = 'S2'"))
         Assert.Equal("A=0000,D=0000,E=0000,F=0110,B=0000", Flags("Pictish"))
         Assert.Equal("C=0110", Flags("Welsh Gaelic"))
+
+        ' Spreadsheets write the flags in capitals, and a line without the L2 column is passed over.
+        name = TempFile("L1;L2;learned" & vbLf & "g;G;FALSE" & vbLf & "h" & vbLf & "i;I;TRUE")
+        Assert.True(Ui.Run(Function() imp.LoadImport(name, "Caps", ";", "Faroese")))
+        Ui.Run(Sub() imp.FoldIntoDatabase(2, Ui.Main.VocabDatabase, added, words))
+        Assert.Equal("g=0000,i=1010", Flags("Faroese"))
     End Sub
 End Class
