@@ -9,6 +9,7 @@ Public Class TrueRandom
         Dim rand As New System.Security.Cryptography.RNGCryptoServiceProvider
         Dim bytes(15) As Byte
         rand.GetNonZeroBytes(bytes)
+        rand.Dispose()
         Dim result As Double = bytes(0)
         For i = 1 To 15
             result *= bytes(i)
@@ -19,7 +20,7 @@ Public Class TrueRandom
     End Function
 
     Function GetNext(ByVal lower As Integer, ByVal upper As Integer) As Integer
-        Return CInt(lower + GetDouble() * (upper - lower))
+        Return CInt(Math.Floor(lower + GetDouble() * (upper - lower + 1)))
     End Function
 
     Function GetNext() As Integer

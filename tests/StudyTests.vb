@@ -128,6 +128,16 @@ Public Class StudyTests
     End Sub
 
     <Fact>
+    Public Sub RandomNumbersTakeEachValueFromLowerToUpperAlike()
+        ' Callers pass the last index as the upper bound, as learning does for the right answer's place.
+        Dim counts(2) As Integer
+        For i As Integer = 1 To 3000
+            counts(Ui.Main.RandomGenerator.GetNext(0, 2)) += 1
+        Next
+        Assert.All(counts, Sub(c) Assert.InRange(c, 800, 1200))
+    End Sub
+
+    <Fact>
     Public Sub StudyRandomTakesTheFirstPriorityWith8WordsAndSelectRandomOnlySelects()
         Dim fresh As Long = Ui.AddStack("Ilocano new", "Ilocano", 8)
         Dim started As Long = Ui.AddStack("Ilocano started", "Ilocano", 8)
