@@ -51,21 +51,23 @@ Public Class clsVersionUpgrades
 
         'Let us now handle individual updates...
         Try
-            ' Each step has its own Try, so a failure lets later steps run; a failed step has not
-            ' written its version and is tried again on the next start.
+            ' Each step has its own Try, so a failure lets later steps run, except that the 5.23 step
+            ' waits for the 5.22 one; a failed step has not written its version and is tried again
+            ' on the next start.
             If GrammarV < 5.21 Then UpdateToGrammarV521()
         Catch
 
         End Try
         ' Keep this before the 5.23 step: each writes its own number, and this order leaves the
         ' highest one stored.
+        Dim dateColumnFailed As Boolean = False
         Try
             If DBV < 5.22 Then StringifyDateColumn()
         Catch
-
+            dateColumnFailed = True
         End Try
         Try
-            If DBV < 5.23 Then AddProgressInsteadOfCountColumn()
+            If DBV < 5.23 AndAlso Not dateColumnFailed Then AddProgressInsteadOfCountColumn()
         Catch
 
         End Try
@@ -95,13 +97,20 @@ Public Class clsVersionUpgrades
         Dim INSERT As New SQLiteCommand("INSERT INTO ""main"".""Stacks"" SELECT * FROM ""main"".""__temp__Stacks""", PL.VocabDatabase)
         Dim DROP As New SQLiteCommand("DROP TABLE ""main"".""__temp__Stacks""", PL.VocabDatabase)
 
-        ALTER1.ExecuteNonQuery()
-        CREATE.ExecuteNonQuery()
-        INSERT.ExecuteNonQuery()
-        DROP.ExecuteNonQuery()
+        Dim T As SQLiteTransaction = PL.VocabDatabase.BeginTransaction()
+        Try
+            ALTER1.ExecuteNonQuery()
+            CREATE.ExecuteNonQuery()
+            INSERT.ExecuteNonQuery()
+            DROP.ExecuteNonQuery()
 
-        Dim UP As New SQLiteCommand("UPDATE Settings SET DatabaseVersion = 5.22", PL.VocabDatabase)
-        UP.ExecuteNonQuery()
+            Dim UP As New SQLiteCommand("UPDATE Settings SET DatabaseVersion = 5.22", PL.VocabDatabase)
+            UP.ExecuteNonQuery()
+            T.Commit()
+        Catch
+            T.Rollback()
+            Throw
+        End Try
     End Sub
 
     ''' <summary>
