@@ -28,6 +28,7 @@ Public Class frmAmbigStudy
             reg.SetValue(Me.Name & "_w", Me.Size.Width)
             reg.SetValue(Me.Name & "_h", Me.Size.Height)
         End If
+        reg.Close()
     End Sub
 
     Dim Initialized As Boolean = False
