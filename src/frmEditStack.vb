@@ -63,6 +63,8 @@ Public Class frmEditStack
         While Reader.Read
             cmbLang.Items.Add(Reader.Item("StackLanguage").ToString)
         End While
+        Reader.Close()
+        SQLCmd.Dispose()
 
         ' Any failure here, including an empty Settings table, leaves the designer fonts in place
         ' and L1Name at "English".
@@ -103,11 +105,16 @@ Public Class frmEditStack
         Catch ex As Exception
             ' just ignore it
         End Try
+        Reader.Close()
+        SQLCmd.Dispose()
 
         ' Auto increment textboxes if necessary
         Try
             ' The +0.5 rounds the height difference up
-            Dim SizeDiff As Integer = CInt(Me.CreateGraphics.MeasureString("Test 123", txtForeign.Font).Height - Me.CreateGraphics.MeasureString("Test 123", New Font("Arial", 8.25)).Height + 0.5)
+            Dim SizeDiff As Integer
+            Using g As Graphics = Me.CreateGraphics, ArialFont As New Font("Arial", 8.25)
+                SizeDiff = CInt(g.MeasureString("Test 123", txtForeign.Font).Height - g.MeasureString("Test 123", ArialFont).Height + 0.5)
+            End Using
 
             ' Then, auto expand textboxes if they will be too small
             If SizeDiff > 0 Then
@@ -341,6 +348,8 @@ Public Class frmEditStack
             ' All values are stored as strings, including ID.
             daDataSet.Tables(0).Rows.Add(New Object() {reader.Item("ID").ToString, reader.Item("English").ToString, reader.Item("Target").ToString})
         End While
+        reader.Close()
+        cmd.Dispose()
 
         ' Bind the table to the datagridview
         dgv.DataSource = daDataSet.Tables(0)
@@ -357,8 +366,8 @@ Public Class frmEditStack
 
         ' Make all of the "ID" columns read-only
         For ColCount = 0 To dgv.Columns.Count - 1
-            ' Try to find anyone with "ID" in its columnname
-            If dgv.Columns(ColCount).Name.ToUpper.Contains("ID") Then
+            ' Find the column named "ID"
+            If dgv.Columns(ColCount).Name = "ID" Then
                 ' Found it, make read only (so it isn't user-edittable)
                 dgv.Columns(ColCount).ReadOnly = True
             End If

@@ -93,11 +93,13 @@ Public Class StackTests
 
     <Fact>
     Public Sub EditStackAddsChangesAndDeletesWordsAndRenames()
-        Dim id As Long = Ui.AddStack("Edit me", "Romansh", 2)
-        Ui.SelectStack("Romansh", id)
+        Dim id As Long = Ui.AddStack("Edit me", "Yiddish", 2)
+        Ui.SelectStack("Yiddish", id)
         Dim f As Form = Ui.Open(Ui.Main.EditSelectedStackToolStripMenuItem, "frmEditStack")
         Dim dgv As DataGridView = CType(Ctl(f, "dgv"), DataGridView)
         Assert.Equal(2, Ui.Run(Function() dgv.Rows.Count))
+        ' Only the ID column is read-only, also where the language's name holds the letters "id".
+        Assert.Equal({True, False, False}, Ui.Run(Function() dgv.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.ReadOnly).ToArray))
         SetText(f, "txtEnglish", "house")
         Click(f, "btnAdd")
         Assert.Equal(Str("InsufficientInformation") & ": " & Str("EnterBothWords"), Ui.AnswerMessage())
@@ -115,7 +117,7 @@ Public Class StackTests
         SetText(f, "txtComments", "two words")
         Click(f, "btnClose")
         Ui.WaitFor(Function() Not Ui.Run(Function() f.Visible))
-        Assert.Equal("Edited:2", Stacks("Romansh"))
+        Assert.Equal("Edited:2", Stacks("Yiddish"))
         Assert.Equal("Edit me en 2=changed,house=chasa", CStr(Ui.Sql("SELECT group_concat(English || '=' || Target, ',') FROM Words WHERE StackID = @p0", id)))
         Dim row As String() = Ui.Run(Function() Ui.Main.dgvStacks.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value.ToString).ToArray).First)
         Assert.Equal({"Edited", "2", "two words"}, {row(0), row(2), row(4)})
