@@ -116,7 +116,9 @@ Public Class frmImport
             Dim tmpName As String
             ' GetTempFileName creates a .tmp file; the name with .txt makes Process.Start open it
             ' with the program associated with text files.
-            tmpName = System.IO.Path.ChangeExtension(System.IO.Path.GetTempFileName, ".txt")
+            Dim tmpFile As String = System.IO.Path.GetTempFileName
+            tmpName = System.IO.Path.ChangeExtension(tmpFile, ".txt")
+            System.IO.File.Delete(tmpFile)
             Dim sw As New System.IO.StreamWriter(tmpName, False)
             sw.Write(sr.ReadToEnd)
             sw.Close()
