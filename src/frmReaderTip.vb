@@ -36,6 +36,8 @@ Public Class frmReaderTip
                 cmbStack.Items.Add(newStack)
             End If
         Loop
+        dr.Close()
+        SQLCMD.Dispose()
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdd.Click
@@ -71,7 +73,12 @@ Public Class frmReaderTip
             Dim idCMD As New SQLiteCommand("SELECT ID FROM Stacks WHERE Name = @NAME AND StackLanguage = @LANG", SollaNo.VocabDatabase)
             idCMD.Parameters.AddWithValue("@NAME", cmbStack.Text)
             idCMD.Parameters.AddWithValue("@LANG", SollaNo.cmbLang.Text)
-            Dim getID As Integer = CInt(idCMD.ExecuteScalar)
+            Dim idResult As Object = idCMD.ExecuteScalar
+            If idResult Is Nothing OrElse IsDBNull(idResult) Then
+                MsgBox("Please select an existing stack, or choose 'Add New...' to create one.", MsgBoxStyle.Exclamation, "Select Stack First")
+                Exit Sub
+            End If
+            Dim getID As Integer = CInt(idResult)
             Dim stackAdd As String = "INSERT INTO Words (StackID, English, Target) VALUES (@SID, @ENGL, @FORE)"
             Dim newAdd As New SQLiteCommand(stackAdd, SollaNo.VocabDatabase)
             newAdd.Parameters.AddWithValue("@SID", getID)
