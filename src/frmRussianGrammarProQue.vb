@@ -33,7 +33,7 @@ Partial Friend Class frmRussianGrammarProQue
 		
 		'BACKWARD COMPATIBILITY KLUDGE!!!
 		If CType(Me.Owner, frmSollaNo).OS = OSType.OSX Then
-			Dim f As Font = New Font("Lucida Grande", Single.Parse("8.25"))
+			Dim f As Font = New Font("Lucida Grande", Single.Parse("8.25", System.Globalization.CultureInfo.InvariantCulture))
 			Dim i As Integer
 			For i=0 To Me.Controls.Count-1
 				Try
