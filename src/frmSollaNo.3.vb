@@ -97,7 +97,7 @@ Partial Public Class frmSollaNo
 
     Public Sub doSelectStackID(ByVal id As Long)
         If dgvStacks.SelectedRows.Count = 1 Then
-            If dgvStacks.SelectedRows(0).Cells(5).ToString = id.ToString Then
+            If dgvStacks.SelectedRows(0).Cells(5).Value.ToString = id.ToString Then
                 Exit Sub
             End If
         End If
