@@ -269,23 +269,30 @@ Partial Public Class frmSollaNo
                             ret = New StackStatus(3)
                             DbReaderMastered.Close()
                         Else
-                            ' The stored date is parsed with the current culture.
-                            Dim MasteredDate As DateTime = DateTime.Parse(DbReaderMastered.Item(0).ToString())
-                            Dim timeSinceMastered As TimeSpan = Now.Subtract(MasteredDate)
+                            Dim DbReaderSettings As SQLiteDataReader = Nothing
+                            Try
+                                ' The stored date is parsed with the current culture.
+                                Dim MasteredDate As DateTime = DateTime.Parse(DbReaderMastered.Item(0).ToString())
+                                Dim timeSinceMastered As TimeSpan = Now.Subtract(MasteredDate)
 
-                            Dim TextQuerySettings As New SQLiteCommand("SELECT DaysBeforeStale FROM Settings", VocabDatabase)
-                            Dim DbReaderSettings As SQLiteDataReader = TextQuerySettings.ExecuteReader()
+                                Dim TextQuerySettings As New SQLiteCommand("SELECT DaysBeforeStale FROM Settings", VocabDatabase)
+                                DbReaderSettings = TextQuerySettings.ExecuteReader()
 
-                            ' With no Settings row the stack is 5. Staleness is strictly greater:
-                            ' with DaysBeforeStale 30, 30.5 days gives 3 and exactly 30 gives 5.
-                            If DbReaderSettings.Read() AndAlso timeSinceMastered.TotalDays > Integer.Parse(DbReaderSettings.Item("DaysBeforeStale").ToString()) Then
-                                ret = New StackStatus(3)
-                            Else
-                                ret = New StackStatus(5)
-                            End If
+                                ' With no Settings row the stack is 5. Staleness is strictly greater:
+                                ' with DaysBeforeStale 30, 30.5 days gives 3 and exactly 30 gives 5.
+                                If DbReaderSettings.Read() AndAlso timeSinceMastered.TotalDays > Integer.Parse(DbReaderSettings.Item("DaysBeforeStale").ToString()) Then
+                                    ret = New StackStatus(3)
+                                Else
+                                    ret = New StackStatus(5)
+                                End If
+                            Catch
+                                ret = New StackStatus(6)
+                            End Try
 
                             DbReaderMastered.Close()
-                            DbReaderSettings.Close()
+                            If Not DbReaderSettings Is Nothing Then
+                                DbReaderSettings.Close()
+                            End If
                         End If
 
                         ' Set only when the Stacks row exists; without it the learned checks below
@@ -441,6 +448,7 @@ Partial Public Class frmSollaNo
         DbReaderNotMarkedMasterdSum.Read()
 
         mastered_count = Integer.Parse(DbReaderNotMarkedMasterdSum.Item("S1").ToString()) + Integer.Parse(DbReaderNotMarkedMasterdSum.Item("S2").ToString()) + Integer.Parse(DbReaderNotMarkedMasterdSum.Item("S3").ToString()) + Integer.Parse(DbReaderNotMarkedMasterdSum.Item("S4").ToString()) + Integer.Parse(DbReaderNotMarkedMasterdSum.Item("S5").ToString())
+        DbReaderNotMarkedMasterdSum.Close()
         ' Example: 4 words, 1 marked (5), others summing 2, 3 and 0 gives 10 of 20, so 50.
         mastered_count += 5 * Long.Parse((New SQLiteCommand("SELECT COUNT(*) FROM Words WHERE " & MasterizedString & " = 1 AND StackID = " & StackID.ToString(), VocabDatabase)).ExecuteScalar().ToString)
         total_count = Long.Parse((New SQLiteCommand("SELECT COUNT(*) FROM Words WHERE StackID = " & StackID.ToString(), VocabDatabase)).ExecuteScalar().ToString) * 5
@@ -539,9 +547,9 @@ Partial Public Class frmSollaNo
 
         If LimitToTestable Then
             If Not WordIsTestable(TotalWords, w) Then
-                ' A word that fails WordIsTestable is replaced by FindRandomWord, which picks only
-                ' from the first selected stack.
-                Return FindRandomWord(IsLearningOtherwiseMastering, LimitToTestable)
+                ' A word that fails WordIsTestable is replaced by a fresh pick from all selected
+                ' stacks.
+                Return FindRandomWordFromMultipleStacks(IsLearningOtherwiseMastering, LimitToTestable, LimitToTestable_FallBackToIncludeAll)
             End If
         End If
 
@@ -607,6 +615,7 @@ TryAgain:
         End If
 
         'If we get here, something went wrong, so we're trying to find another word:
+        LearnReader.Close()
         If LimitToTestableTries < 15 Then
             LimitToTestableTries += 1
             GoTo TryAgain
