@@ -380,6 +380,7 @@ Public Partial Class frmSollaNo
             ' DoNotPickFromLastX is read from the first Settings row; if the table is empty the
             ' word is accepted without any check.
             LastTimesNum = Long.Parse(DR("DoNotPickFromLastX").ToString)
+            DR.Close()
             ' Zero turns the recently tested filter off entirely.
             If LastTimesNum = 0 Then
                 Return True
@@ -407,10 +408,10 @@ Public Partial Class frmSollaNo
 
                 If word.ID = Long.Parse(DR2("ID").ToString) Then 'Compare for case where no other words in stack
                     word = FindRandomWord(True, False)
-                    ' Passing a pool size of 999999 sends the recursive check into the per-entry
-                    ' branch below, so the replacement word is tested against the last X entries,
-                    ' not just the most recent one.
-                    While (Not WordIsTestable(999999, word))
+                    ' Passing the same pool size keeps the recursive check in this branch, so the
+                    ' replacement word is compared with the most recent entries only, as the last
+                    ' X entries may hold every word of the stack.
+                    While (Not WordIsTestable(poolsize, word))
                         word = FindRandomWord(True, False)
                     End While
                     DR2.Close()
@@ -423,7 +424,7 @@ Public Partial Class frmSollaNo
                 If DR2.Read() And (RandomGenerator.GetNext(0, 1) = 1) Then 'check again
                     If word.ID = Long.Parse(DR2("ID").ToString) Then
                         word = FindRandomWord(True, False)
-                        While (Not WordIsTestable(999999, word))
+                        While (Not WordIsTestable(poolsize, word))
                             word = FindRandomWord(True, False)
                         End While
                         DR2.Close()
@@ -445,14 +446,17 @@ Public Partial Class frmSollaNo
                 ' rejects the word.
                 While DR2.Read And (LastTimesNum > 0)
                     If word.ID = Long.Parse(DR2("ID").ToString) Then
+                        DR2.Close()
                         Return False
                     End If
                     LastTimesNum -= 1
                 End While
+                DR2.Close()
                 Return True
             End If
 
         End If
+        DR.Close()
         Return True
     End Function
 
@@ -481,6 +485,7 @@ Public Partial Class frmSollaNo
             "LastTry3Result = 0, LastTry4Result = 0, LastTry5Result = 0, Learned = 0, TotalMisses = " & Math.Min(Int32.MaxValue, SafeParse(DR("TotalMisses").ToString) + 1).ToString &
             " WHERE ID = " & WordID.ToString, VocabDatabase)
             CmdFox.ExecuteNonQuery()
+            DR.Close()
             Exit Sub
 
         ElseIf Not Correct And Not IsLearningOtherwiseMastering And DR("Mastered").ToString = "1" Then
@@ -489,6 +494,7 @@ Public Partial Class frmSollaNo
             "LastTry3Result = 0, LastTry4Result = 0, LastTry5Result = 0, Mastered = 0, TotalMisses = " & Math.Min(Int32.MaxValue, SafeParse(DR("TotalMisses").ToString) + 1).ToString &
             " WHERE ID = " & WordID.ToString, VocabDatabase)
             CmdFox.ExecuteNonQuery()
+            DR.Close()
             Exit Sub
         End If
 
