@@ -19,7 +19,7 @@ Public Class frmTicker
    End Sub
    Private Sub frmTicker_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
       ' Every way of closing the ticker brings back the main window.
-      CType(Owner, frmSollaNo).Show()
+      If Owner IsNot Nothing AndAlso Not Owner.IsDisposed Then CType(Owner, frmSollaNo).Show()
    End Sub
    Public Sub Init()
       TestFontSize(True)
@@ -82,6 +82,7 @@ Public Class frmTicker
             Catch
             End Try
             rdr = cmd.ExecuteReader
+            rdr.Read()
             m_BackColor = Color.White
          End Try
 
@@ -100,6 +101,7 @@ Public Class frmTicker
             m_ForeColor = Color.Black
          End Try
       End If
+      rdr.Close()
       ' False because these values were just read from the database.
       UpdateTickerPrefs(False)
 
@@ -167,10 +169,12 @@ Public Class frmTicker
       If IncreasedSize And DecreasedSize Then Exit Sub
 
       Dim s As String = "Testing 123"
-      Dim sz As SizeF = sm1.CreateGraphics.MeasureString(s, sm1.Font)
+      Dim g As Graphics = sm1.CreateGraphics
+      Dim sz As SizeF = g.MeasureString(s, sm1.Font)
+      g.Dispose()
       ' Text taller than the control shrinks the font 0.5pt per step; more than 3px of slack grows
       ' it 0.5pt. For example, a 44px line in a 40px control shrinks until it fits.
-      If sz.Height > sm1.Height Then
+      If sz.Height > sm1.Height AndAlso sm1.Font.Size > 0.5F Then
          IncreasedSize = True
          sm1.Font = New Font(sm1.Font.FontFamily, sm1.Font.Size - 0.5F)
          TestFontSize()

@@ -58,6 +58,12 @@ Public Class TickerReaderLinksTests
         t = CType(Ui.Open(Ui.Main.ShowTickerToolStripMenuItem, "frmTicker"), frmTicker)
         Ui.WaitFor(Function() Ui.Run(Function() t.sm1.ScrollSpeed = 7 And t.sm1.ForeColor.ToArgb = Color.Yellow.ToArgb))
         Ui.Run(Sub() t.CloseTickerToolStripMenuItem.PerformClick())
+
+        ' Older databases hold 'White', which is no colour number; the saved text colour stays.
+        Ui.Sql("UPDATE Settings SET TickerBackColor = 'White'")
+        t = CType(Ui.Open(Ui.Main.ShowTickerToolStripMenuItem, "frmTicker"), frmTicker)
+        Ui.WaitFor(Function() Ui.Run(Function() t.sm1.BackColor.ToArgb = Color.White.ToArgb And t.sm1.ForeColor.ToArgb = Color.Yellow.ToArgb))
+        Ui.Run(Sub() t.CloseTickerToolStripMenuItem.PerformClick())
         Ui.Sql("UPDATE Settings SET TickerSpeed = 2, TickerBackColor = '-1', TickerForeColor = '-16777216'")
     End Sub
 
