@@ -45,6 +45,7 @@ Public Class frmWordfall
             If IsClosed Then Exit While
             Dim Dirty As Boolean = False
             Try
+                SyncLock Running
                 For I As Integer = 0 To Running.Count - 1
                     ' RemoveAt below shortens the list while this loop runs, so the bound fixed at
                     ' the start can overrun; this check stops at the current end.
@@ -67,6 +68,7 @@ Public Class frmWordfall
                         End If
                     End If
                 Next
+                End SyncLock
             Catch
             End Try
 
@@ -76,6 +78,7 @@ Public Class frmWordfall
             Dim Current As Integer = 0
             If Running.Count < MaxAtOnce Then
                 Try
+                    SyncLock Running
                     While Current < TriesToAdd
                         Current += 1
                         ' With an empty word list, Item(0) throws and the empty Catch means
@@ -101,6 +104,7 @@ Public Class frmWordfall
                         GoTo OutOfWordLoop
 LoopErReal:
                     End While
+                    End SyncLock
                 Catch
                 End Try
             End If
@@ -111,8 +115,12 @@ OutOfWordLoop:
     End Sub
 
     Public Function FindNonCollisionRect(ByVal L1 As String, ByVal L2 As String) As Rectangle
-        Dim L1Ext As SizeF = FallPanel.CreateGraphics().MeasureString(L1, TextFont, FallPanel.Width)
-        Dim L2Ext As SizeF = FallPanel.CreateGraphics.MeasureString(L2, TextFont, FallPanel.Width)
+        Dim L1Ext As SizeF
+        Dim L2Ext As SizeF
+        Using Gr As Graphics = FallPanel.CreateGraphics()
+            L1Ext = Gr.MeasureString(L1, TextFont, FallPanel.Width)
+            L2Ext = Gr.MeasureString(L2, TextFont, FallPanel.Width)
+        End Using
         Dim MaxExt As SizeF = IIf(L1Ext.Width > L2Ext.Width, L1Ext, L2Ext)
         ' The box is sized for the wider text on two lines, since both lines are drawn in the
         ' lower third.
@@ -149,6 +157,7 @@ OutOfWordLoop:
         g.SmoothingMode = Drawing2D.SmoothingMode.HighSpeed
         g.Clear(Color.LightBlue)
         Try
+            SyncLock Running
             ' Words whose top is at or below two thirds of the height show the answer in red, e.g.
             ' from 200 on a 300-pixel panel.
             Dim YSpaceLine As Integer = CInt(FallPanel.Height / 3 * 2)
@@ -162,6 +171,7 @@ OutOfWordLoop:
                     g.DrawString(Word.L1 & vbCrLf & Word.L2, TextFont, Brushes.Red, Word.Location.X, Word.Location.Y)
                 End If
             Next
+            End SyncLock
         Catch
         End Try
         g.DrawLine(Pens.Red, 0, FallPanel.Height, FallPanel.Width, FallPanel.Height)
@@ -185,6 +195,7 @@ OutOfWordLoop:
         Dim SearchWord As String = frmSollaNo.RemoveDiacritics(TextBox1.Text.ToLower.Trim)
         Dim LineOnHalf As Integer = Math.Round(FallPanel.Height / 2)
         Try
+            SyncLock Running
             For I As Integer = 0 To Running.Count - 1
                 If I > Running.Count - 1 Then Exit Sub
                 Dim RunWord As RunningWord = DirectCast(Running(I), RunningWord)
@@ -204,6 +215,7 @@ OutOfWordLoop:
 
                 End If
             Next
+            End SyncLock
         Catch
         End Try
     End Sub
