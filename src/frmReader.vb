@@ -252,7 +252,7 @@ Public Class frmReader
             ' FontSize is parsed with the current culture's number format.
             Dim FontAnswers As New Font((Result("FontNameAnswers")).ToString, Single.Parse((Result("FontSize")).ToString))
             If CType(Owner, frmSollaNo).OS = OSType.OSX And CType(Owner, frmSollaNo).cmbLang.Text = "Russian" Then
-                FontAnswers = New Font("Lucida Grande", Single.Parse("8.25"))
+                FontAnswers = New Font("Lucida Grande", Single.Parse("8.25", System.Globalization.CultureInfo.InvariantCulture))
             End If
             txtText.Font = FontAnswers
         End If

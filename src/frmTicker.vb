@@ -38,7 +38,7 @@ Public Class frmTicker
          End Try
 
          If CType(Owner, frmSollaNo).OS = OSType.OSX And CType(Owner, frmSollaNo).cmbLang.Text = "Russian" Then
-            Font = New Font("Lucida Grande", Single.Parse("8.25"))
+            Font = New Font("Lucida Grande", Single.Parse("8.25", System.Globalization.CultureInfo.InvariantCulture))
             FontAnswers = Font
          End If
 
@@ -49,7 +49,7 @@ Public Class frmTicker
             sm1.Font = FontAnswers
          End If
          If CType(Owner, frmSollaNo).OS = OSType.OSX And CType(Owner, frmSollaNo).cmbLang.Text = "Russian" Then
-            sm1.Font = New Font("Lucida Grande", Single.Parse("8.25"))
+            sm1.Font = New Font("Lucida Grande", Single.Parse("8.25", System.Globalization.CultureInfo.InvariantCulture))
          End If
 
          ' A missing or unreadable column is added with a default. The inner Catch swallows the
