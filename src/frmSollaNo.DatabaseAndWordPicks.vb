@@ -227,7 +227,7 @@ Partial Public Class frmSollaNo
     ''' </summary>
     Private Function ComputeStatus(ByVal StackID As Long) As StackStatus
         Try
-            Dim ret As New StackStatus(6)
+            Dim ret As New StackStatus(StackStatus.Unattempted)
             Dim CmdShownBefore As SQLiteCommand
             Dim DbReaderShownBefore As SQLiteDataReader = Nothing
             Dim CmdUnmastered As SQLiteCommand
@@ -248,7 +248,7 @@ Partial Public Class frmSollaNo
             If Not DbReaderShownBefore.HasRows Then
                 'This stack has never been studied.
 
-                ret = New StackStatus(6)
+                ret = New StackStatus(StackStatus.Unattempted)
             Else
                 Dim StatusFound As Boolean = False
 
@@ -266,7 +266,7 @@ Partial Public Class frmSollaNo
                         Dim o As Object = DbReaderMastered.Item(0)
 
                         If o Is Nothing OrElse IsDBNull(o) Then
-                            ret = New StackStatus(3)
+                            ret = New StackStatus(StackStatus.Expired)
                             DbReaderMastered.Close()
                         Else
                             Dim DbReaderSettings As SQLiteDataReader = Nothing
@@ -281,12 +281,12 @@ Partial Public Class frmSollaNo
                                 ' With no Settings row the stack is 5. Staleness is strictly greater:
                                 ' with DaysBeforeStale 30, 30.5 days gives 3 and exactly 30 gives 5.
                                 If DbReaderSettings.Read() AndAlso timeSinceMastered.TotalDays > Integer.Parse(DbReaderSettings.Item("DaysBeforeStale").ToString()) Then
-                                    ret = New StackStatus(3)
+                                    ret = New StackStatus(StackStatus.Expired)
                                 Else
-                                    ret = New StackStatus(5)
+                                    ret = New StackStatus(StackStatus.Mastered)
                                 End If
                             Catch
-                                ret = New StackStatus(6)
+                                ret = New StackStatus(StackStatus.Unattempted)
                             End Try
 
                             DbReaderMastered.Close()
@@ -320,19 +320,19 @@ Partial Public Class frmSollaNo
                     ' Every word learned gives 2 if some word is mastered or some learned word has
                     ' a positive last try, and 4 otherwise.
                     If Not DbReaderNotMarkedMastered.HasRows And DbReaderMarkedMastered.HasRows Then
-                        ret = New StackStatus(2)
+                        ret = New StackStatus(StackStatus.CurrentlyMastering)
                     ElseIf Not DbReaderNotMarkedMastered.HasRows And DbReaderNotMarkedLearned.HasRows Then
-                        ret = New StackStatus(2)
+                        ret = New StackStatus(StackStatus.CurrentlyMastering)
                     ElseIf Not DbReaderNotMarkedMastered.HasRows Then
-                        ret = New StackStatus(4)
+                        ret = New StackStatus(StackStatus.Learned)
                     ElseIf Not DbReaderMarkedMastered.HasRows And DbReaderMarkedLearned.HasRows Then
-                        ret = New StackStatus(1)
+                        ret = New StackStatus(StackStatus.CurrentlyLearning)
                     ElseIf DbReaderShownBefore.HasRows Then
-                        ret = New StackStatus(1)
+                        ret = New StackStatus(StackStatus.CurrentlyLearning)
                     ElseIf ret Is Nothing Then
                         'This stack has never been studied.
 
-                        ret = New StackStatus(6)
+                        ret = New StackStatus(StackStatus.Unattempted)
                     End If
                 End If
             End If
@@ -366,9 +366,9 @@ Partial Public Class frmSollaNo
         Catch ex As InvalidCastException
 
             'Data cast error
-            Return New StackStatus(6)
+            Return New StackStatus(StackStatus.Unattempted)
         Catch ex As Exception
-            Return New StackStatus(6)
+            Return New StackStatus(StackStatus.Unattempted)
         End Try
     End Function
 

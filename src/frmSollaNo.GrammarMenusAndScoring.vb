@@ -655,11 +655,11 @@ Public Partial Class frmSollaNo
         ' Status values are tried in this order: 3, 2, 4, 1, then 6. Only slots 0 to 4 are filled
         ' and the loop below stops after slot 4.
         Dim Priority(5) As StackStatus
-        Priority(0) = New StackStatus(3)
-        Priority(1) = New StackStatus(2)
-        Priority(2) = New StackStatus(4)
-        Priority(3) = New StackStatus(1)
-        Priority(4) = New StackStatus(6)
+        Priority(0) = New StackStatus(StackStatus.Expired)
+        Priority(1) = New StackStatus(StackStatus.CurrentlyMastering)
+        Priority(2) = New StackStatus(StackStatus.Learned)
+        Priority(3) = New StackStatus(StackStatus.CurrentlyLearning)
+        Priority(4) = New StackStatus(StackStatus.Unattempted)
         Dim i As Integer
         'Select all possibilities with in-use, then training, then available stacks
         For i = 0 To dgvStacks.Rows.Count - 1

@@ -382,38 +382,38 @@ Partial Public Class frmSollaNo
         End If
 
         Dim status As StackStatus = ComputeStatus(Long.Parse(dgvStacks.SelectedRows(0).Cells(5).Value.ToString))
-        If status.EqualsStatus(6) Then
+        If status.EqualsStatus(StackStatus.Unattempted) Then
             'Unattempted
             Dim e As New frmLearning
             e.Owner = Me
             clsGlobals.AddGenericFormHandlers(e)
             e.ShowDialog()
-        ElseIf status.EqualsStatus(1) Then
+        ElseIf status.EqualsStatus(StackStatus.CurrentlyLearning) Then
             'Learning
             Dim e As New frmLearning
             e.Owner = Me
             clsGlobals.AddGenericFormHandlers(e)
             e.ShowDialog()
-        ElseIf status.EqualsStatus(2) Then
+        ElseIf status.EqualsStatus(StackStatus.CurrentlyMastering) Then
             'Mastering
             Dim e As New frmMastering
             e.Owner = Me
             clsGlobals.AddGenericFormHandlers(e)
             e.ShowDialog()
-        ElseIf status.EqualsStatus(3) Then
+        ElseIf status.EqualsStatus(StackStatus.Expired) Then
             'Ambiguous Mastering
             doResetSelected(4, True, True)
             Dim e As New frmMastering
             clsGlobals.AddGenericFormHandlers(e)
             e.Owner = Me
             e.ShowDialog()
-        ElseIf status.EqualsStatus(4) Then
+        ElseIf status.EqualsStatus(StackStatus.Learned) Then
             'Ambiguous Reviewing
             Dim e As New frmMastering
             clsGlobals.AddGenericFormHandlers(e)
             e.Owner = Me
             e.ShowDialog()
-        ElseIf status.EqualsStatus(5) Then
+        ElseIf status.EqualsStatus(StackStatus.Mastered) Then
             'Ambiguous Learned
             Dim e As New frmAmbigStudy
             clsGlobals.AddGenericFormHandlers(e)

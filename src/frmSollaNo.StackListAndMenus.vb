@@ -451,20 +451,20 @@ Partial Public Class frmSollaNo
                     Dim isPhase As Int32 = 0
                     ' Statuses 1 and 6 give isPhase 0, and 2, 4 and 5 give 1. Status 3 keeps the
                     ' default 0. isPhase 0 passes True to the counting functions.
-                    If sstatus.EqualsStatus(1) Or sstatus.EqualsStatus(6) Then
+                    If sstatus.EqualsStatus(StackStatus.CurrentlyLearning) Or sstatus.EqualsStatus(StackStatus.Unattempted) Then
                         isPhase = 0
-                    ElseIf sstatus.EqualsStatus(2) Or sstatus.EqualsStatus(4) Or sstatus.EqualsStatus(5) Then
+                    ElseIf sstatus.EqualsStatus(StackStatus.CurrentlyMastering) Or sstatus.EqualsStatus(StackStatus.Learned) Or sstatus.EqualsStatus(StackStatus.Mastered) Then
                         isPhase = 1
                     End If
                     ' For statuses 4 and 5 the column shows 100% or "-". For 6 and 3 it shows 0%
                     ' or the total word count. Any other status is computed per stack.
-                    If sstatus.EqualsStatus(4) Or sstatus.EqualsStatus(5) Then
+                    If sstatus.EqualsStatus(StackStatus.Learned) Or sstatus.EqualsStatus(StackStatus.Mastered) Then
                         If r.Item("ProgressInsteadOfCount").ToString = "1" Then
                             words_left = "100%"
                         Else
                             words_left = "-"
                         End If
-                    ElseIf sstatus.EqualsStatus(6) Or sstatus.EqualsStatus(3) Then
+                    ElseIf sstatus.EqualsStatus(StackStatus.Unattempted) Or sstatus.EqualsStatus(StackStatus.Expired) Then
                         If r.Item("ProgressInsteadOfCount").ToString = "1" Then
                             words_left = "0%"
                         Else
@@ -524,17 +524,17 @@ Partial Public Class frmSollaNo
 
         ' The call order fixes the order of parts in SummaryString: statuses 3, 5, 2, 4, 1, 6. The
         ' same StackStatus is reused by changing its internal value.
-        Dim ss = New StackStatus(3)
+        Dim ss = New StackStatus(StackStatus.Expired)
         AddToStatusSummaryString(StatisticsHash, ss.ToString, SummaryString, WordTotal)
-        ss.SetInternal(5)
+        ss.SetInternal(StackStatus.Mastered)
         AddToStatusSummaryString(StatisticsHash, ss.ToString, SummaryString, WordTotal)
-        ss.SetInternal(2)
+        ss.SetInternal(StackStatus.CurrentlyMastering)
         AddToStatusSummaryString(StatisticsHash, ss.ToString, SummaryString, WordTotal)
-        ss.SetInternal(4)
+        ss.SetInternal(StackStatus.Learned)
         AddToStatusSummaryString(StatisticsHash, ss.ToString, SummaryString, WordTotal)
-        ss.SetInternal(1)
+        ss.SetInternal(StackStatus.CurrentlyLearning)
         AddToStatusSummaryString(StatisticsHash, ss.ToString, SummaryString, WordTotal)
-        ss.SetInternal(6)
+        ss.SetInternal(StackStatus.Unattempted)
         AddToStatusSummaryString(StatisticsHash, ss.ToString, SummaryString, WordTotal)
 
         dgvStacks.Visible = True
