@@ -9,7 +9,7 @@ Public Class frmAddStack
     Dim VocabForm As frmSollaNo
     Dim Initialized As Boolean = False
 
-    Private Sub frmAddLanguage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddStack_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Owner is cast to frmSollaNo here, so opening this dialog without that owner makes
         ' every later step fail.
         VocabForm = Owner

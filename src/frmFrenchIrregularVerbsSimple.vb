@@ -146,7 +146,7 @@ Public Class frmFrenchIrregularVerbsSimple
         ClearingAll = False
 
     End Sub
-    Private Sub frmFrenchRegularVerbsSimple_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmFrenchIrregularVerbsSimple_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' The designer already checks rdEtre, so this raises no CheckedChanged and the verb has to
         ' be loaded explicitly below.
         rdEtre.Checked = True

@@ -178,7 +178,7 @@ Public Class frmItalianIrregularVerbsSimple
     ''' The designer already checks rdEssere, so setting it again raises no CheckedChanged and the
     ''' first verb is loaded explicitly.
     ''' </summary>
-    Private Sub frmItalianRegularVerbsSimple_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmItalianIrregularVerbsSimple_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         rdEssere.Checked = True
         ShowIrregularVerb("ESSERE")
 

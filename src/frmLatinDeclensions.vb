@@ -131,7 +131,7 @@ Friend Class frmLatinDeclensions
 
     End Sub
 
-    Private Sub frmItalianRegularVerbsSimple_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmLatinDeclensions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         FillVerbList()
 

@@ -132,7 +132,7 @@ Friend Class frmLatinDeclensionsIrr
 
     End Sub
 
-    Private Sub frmItalianRegularVerbsSimple_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub frmLatinDeclensionsIrr_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 		
         ' rdILLE is already checked at design time, so this raises no CheckedChanged and the first
         ' table has to be loaded explicitly.

@@ -237,7 +237,7 @@ Partial Friend Class frmLatinIrregularVerbsIndic
         _3rdPlurFutPerfz.BackColor = Color.White
         ClearingAll = False
     End Sub
-    Private Sub frmItalianRegularVerbsSimple_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub frmLatinIrregularVerbsIndic_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' Checking the button raises CheckedChanged, which loads ESSE by itself. The direct call
         ' still loads ESSE if the button was already checked, since then no event fires.
         Me.rdESSE.Checked = True

@@ -81,7 +81,7 @@ Partial Public Class frmSollaNo
     ''' Activated fires every time the window regains focus. The static flag makes InitialSetup run
     ''' only on the first activation, once the form is already shown.
     ''' </summary>
-    Private Sub frmVocabTrainer_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmSollaNo_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Static doStartup As Boolean = True
         If doStartup Then
             doStartup = False
