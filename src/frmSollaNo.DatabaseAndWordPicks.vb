@@ -236,10 +236,10 @@ Partial Public Class frmSollaNo
             Dim DbReaderMarkedLearned As SQLiteDataReader = Nothing
             Dim CmdMarkedMastered As SQLiteCommand
             Dim DbReaderMarkedMastered As SQLiteDataReader = Nothing
+            Dim CmdLearnedWithProgress As SQLiteCommand
+            Dim DbReaderLearnedWithProgress As SQLiteDataReader = Nothing
             Dim CmdNotMarkedLearned As SQLiteCommand
             Dim DbReaderNotMarkedLearned As SQLiteDataReader = Nothing
-            Dim CmdNotMarkedMastered As SQLiteCommand
-            Dim DbReaderNotMarkedMastered As SQLiteDataReader = Nothing
 
             ' Only HasRows matters; any word with nonzero ShownBefore counts as studied.
             CmdShownBefore = New SQLiteCommand("SELECT DISTINCT ShownBefore FROM Words WHERE NOT ShownBefore = 0 AND StackID = " & StackID.ToString(), VocabDatabase)
@@ -309,21 +309,20 @@ Partial Public Class frmSollaNo
                     CmdMarkedMastered = New SQLiteCommand("SELECT DISTINCT Mastered FROM Words WHERE Mastered = 1 AND StackID = " & StackID.ToString(), VocabDatabase)
                     DbReaderMarkedMastered = CmdMarkedMastered.ExecuteReader()
                     ' Learned words with at least one positive result among the five last tries.
-                    CmdNotMarkedLearned = New SQLiteCommand("SELECT * FROM Words WHERE Learned = 1 AND (LastTry1Result + LastTry2Result + LastTry3Result + LastTry4Result + LastTry5Result) > 0 AND StackID = " & StackID.ToString(), VocabDatabase)
-                    DbReaderNotMarkedLearned = CmdNotMarkedLearned.ExecuteReader()
+                    CmdLearnedWithProgress = New SQLiteCommand("SELECT * FROM Words WHERE Learned = 1 AND (LastTry1Result + LastTry2Result + LastTry3Result + LastTry4Result + LastTry5Result) > 0 AND StackID = " & StackID.ToString(), VocabDatabase)
+                    DbReaderLearnedWithProgress = CmdLearnedWithProgress.ExecuteReader()
 
-                    ' Despite its name, this reader holds words not marked learned; no rows means
-                    ' every word is learned.
-                    CmdNotMarkedMastered = New SQLiteCommand("SELECT DISTINCT Learned FROM Words WHERE NOT Learned = 1 AND StackID = " & StackID.ToString(), VocabDatabase)
-                    DbReaderNotMarkedMastered = CmdNotMarkedMastered.ExecuteReader()
+                    ' No rows means every word is learned.
+                    CmdNotMarkedLearned = New SQLiteCommand("SELECT DISTINCT Learned FROM Words WHERE NOT Learned = 1 AND StackID = " & StackID.ToString(), VocabDatabase)
+                    DbReaderNotMarkedLearned = CmdNotMarkedLearned.ExecuteReader()
 
                     ' Every word learned gives 2 if some word is mastered or some learned word has
                     ' a positive last try, and 4 otherwise.
-                    If Not DbReaderNotMarkedMastered.HasRows And DbReaderMarkedMastered.HasRows Then
+                    If Not DbReaderNotMarkedLearned.HasRows And DbReaderMarkedMastered.HasRows Then
                         ret = New StackStatus(StackStatus.CurrentlyMastering)
-                    ElseIf Not DbReaderNotMarkedMastered.HasRows And DbReaderNotMarkedLearned.HasRows Then
+                    ElseIf Not DbReaderNotMarkedLearned.HasRows And DbReaderLearnedWithProgress.HasRows Then
                         ret = New StackStatus(StackStatus.CurrentlyMastering)
-                    ElseIf Not DbReaderNotMarkedMastered.HasRows Then
+                    ElseIf Not DbReaderNotMarkedLearned.HasRows Then
                         ret = New StackStatus(StackStatus.Learned)
                     ElseIf Not DbReaderMarkedMastered.HasRows And DbReaderMarkedLearned.HasRows Then
                         ret = New StackStatus(StackStatus.CurrentlyLearning)
@@ -341,8 +340,8 @@ Partial Public Class frmSollaNo
                 DbReaderShownBefore.Close()
             End If
 
-            If Not DbReaderNotMarkedMastered Is Nothing Then
-                DbReaderNotMarkedMastered.Close()
+            If Not DbReaderNotMarkedLearned Is Nothing Then
+                DbReaderNotMarkedLearned.Close()
             End If
 
             If Not DbReaderUnmastered Is Nothing Then
@@ -354,8 +353,8 @@ Partial Public Class frmSollaNo
                 DbReaderMarkedMastered.Close()
             End If
 
-            If Not DbReaderNotMarkedLearned Is Nothing Then
-                DbReaderNotMarkedLearned.Close()
+            If Not DbReaderLearnedWithProgress Is Nothing Then
+                DbReaderLearnedWithProgress.Close()
             End If
 
             If Not DbReaderMarkedLearned Is Nothing Then

@@ -481,19 +481,19 @@ Public Partial Class frmSollaNo
             Exit Sub
         ElseIf Not Correct And IsLearningOtherwiseMastering And DR("Learned").ToString = "1" Then
             'Answer Incorrectly. Reset all the progress
-            Dim CmdFox As New SQLiteCommand("UPDATE Words SET LastTry1Result = 0, LastTry2Result = 0, " &
+            Dim CmdResetProgress As New SQLiteCommand("UPDATE Words SET LastTry1Result = 0, LastTry2Result = 0, " &
             "LastTry3Result = 0, LastTry4Result = 0, LastTry5Result = 0, Learned = 0, TotalMisses = " & Math.Min(Int32.MaxValue, SafeParse(DR("TotalMisses").ToString) + 1).ToString &
             " WHERE ID = " & WordID.ToString, VocabDatabase)
-            CmdFox.ExecuteNonQuery()
+            CmdResetProgress.ExecuteNonQuery()
             DR.Close()
             Exit Sub
 
         ElseIf Not Correct And Not IsLearningOtherwiseMastering And DR("Mastered").ToString = "1" Then
             'Answer Incorrectly. Reset all the progress
-            Dim CmdFox As New SQLiteCommand("UPDATE Words SET LastTry1Result = 0, LastTry2Result = 0, " &
+            Dim CmdResetProgress As New SQLiteCommand("UPDATE Words SET LastTry1Result = 0, LastTry2Result = 0, " &
             "LastTry3Result = 0, LastTry4Result = 0, LastTry5Result = 0, Mastered = 0, TotalMisses = " & Math.Min(Int32.MaxValue, SafeParse(DR("TotalMisses").ToString) + 1).ToString &
             " WHERE ID = " & WordID.ToString, VocabDatabase)
-            CmdFox.ExecuteNonQuery()
+            CmdResetProgress.ExecuteNonQuery()
             DR.Close()
             Exit Sub
         End If
