@@ -102,8 +102,9 @@ Public Class RomanceDrillTests
                 Assert.True(rows(i).Height >= texts(i).Height AndAlso rows(i).Width >= texts(i).Width + 17, rows(i).ToString & " " & texts(i).ToString)
                 Assert.True(rows(i).Bottom <= If(i < 6, rows(i + 1).Top, Ui.Run(Function() f.Controls("GroupBox2").ClientSize.Height)))
             Next
-            ' The question box holds the lines its text wraps to in the word font, above the group.
-            Dim lines As Size = Ui.Run(Function() TextRenderer.MeasureText(question.Text, question.Font, New Size(question.ClientSize.Width, 0), TextFormatFlags.WordBreak))
+            ' The question box holds the lines its text wraps to in the word font, as the label lays
+            ' them out (TextRenderer breaks some prompts, such as "I will be", where it does not).
+            Dim lines As Size = Ui.Run(Function() question.GetPreferredSize(New Size(question.ClientSize.Width, 0)))
             Assert.True(Ui.Run(Function() question.ClientSize.Height >= lines.Height AndAlso question.Bottom <= f.Controls("GroupBox2").Top), lines.ToString)
             Assert.True(Ui.Run(Function() f.Controls("GroupBox2").Bottom <= f.Controls("Button1").Top AndAlso Screen.FromControl(f).WorkingArea.Contains(f.Bounds) AndAlso (f.Controls("Button1").Bottom <= f.ClientSize.Height OrElse f.VerticalScroll.Visible)))
             If fontSize = 12 Then Assert.Equal(New Size(404, 326), Ui.Run(Function() f.ClientSize))

@@ -42,7 +42,7 @@ Public Class StartTests
         Thread.Sleep(1000)
         Shell("windowsize " & window & " 700 480")
         Thread.Sleep(1000)
-        Dim moved As String = Shell("getwindowgeometry " & window)
+        Dim moved As String = Shell("getwindowgeometry " & window).Replace(window, "")
         Shell("windowactivate --sync " & window & " key --delay 300 alt+f q")
         Assert.True(program.WaitForExit(20000), "Quit ends the program")
         Using c As New SQLiteConnection("Data Source=" & db)
@@ -55,7 +55,7 @@ Public Class StartTests
         window = WaitForWindow("^SollaNo \(Version")
         Dim bounds As String = ""
         For i As Integer = 1 To 40
-            bounds = Shell("getwindowgeometry " & window)
+            bounds = Shell("getwindowgeometry " & window).Replace(window, "")
             If bounds = moved Then Exit For
             Thread.Sleep(500)
         Next
