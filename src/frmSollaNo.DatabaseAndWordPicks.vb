@@ -378,15 +378,21 @@ Partial Public Class frmSollaNo
     End Sub
 
     ''' <summary>
-    ''' Adds distinct words by ID until DumpTo holds exactly count. The loop only ends if that many
-    ''' distinct eligible words exist besides NotThisWord and DumpTo does not already exceed count.
-    ''' Words already in DumpTo are not tracked, so they can be picked again.
+    ''' Adds distinct words by ID until DumpTo holds exactly count. In testable mode it throws
+    ''' MinimumWordsException when the stack's testable words besides NotThisWord are fewer than the
+    ''' words still wanted. The loop only ends if that many distinct eligible words exist and DumpTo
+    ''' does not already exceed count. Words already in DumpTo are not tracked, so they can be
+    ''' picked again.
     ''' </summary>
     Public Sub FindRandomWords(ByVal IsLearningOtherwiseMastering As Boolean, ByRef DumpTo As ArrayList, ByVal count As Integer, ByVal LimitToTestable As Boolean, Optional ByVal NotThisWord As clsVocabWord = Nothing)
         Dim DuplicateTracker As New ArrayList
 
         If Not NotThisWord Is Nothing Then
             DuplicateTracker.Add(NotThisWord.ID)
+        End If
+
+        If LimitToTestable AndAlso CountUnmarkedWords(IsLearningOtherwiseMastering) - DuplicateTracker.Count < count - DumpTo.Count Then
+            Throw New MinimumWordsException
         End If
 
         While DumpTo.Count <> count

@@ -121,6 +121,19 @@ Public Class StudyTests
         Ui.SelectStack("Tagalog", small)
         Ui.Post(Sub() Ui.Main.Button1.PerformClick())
         Assert.StartsWith(S("NotEnoughWords") & ": " & S("TheStack") & " 'Tagalog S' " & S("LessThan8CannotStudy"), Ui.AnswerMessage())
+        ' Testable picks can take every other word of the stack, and asking for more ends with the exception.
+        Dim word As clsVocabWord = Ui.Run(Function() Ui.Main.FindRandomWord(True, True))
+        Dim others As New ArrayList
+        Ui.Run(Sub() Ui.Main.FindRandomWords(True, others, 6, True, word))
+        Assert.Equal(6, others.Count)
+        Assert.True(Ui.Run(Function()
+                               Try
+                                   Ui.Main.FindRandomWords(True, New ArrayList, 7, True, word)
+                               Catch ex As MinimumWordsException
+                                   Return True
+                               End Try
+                               Return False
+                           End Function))
         Ui.Settle()
         Ui.Run(Sub() Ui.Main.dgvStacks.SelectAll())
         Ui.Post(Sub() Ui.Main.StudySelectedStackToolStripMenuItem.PerformClick())
